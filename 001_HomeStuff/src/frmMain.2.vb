@@ -1,0 +1,17 @@
+#Region " Imports "
+
+Imports BraneRia
+Imports System.Drawing.Printing
+Imports CrystalDecisions.CrystalReports.Engine
+
+#End Region
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+
+#End Region
+
+End Class
