@@ -35,6 +35,24 @@ Public Class swPictView
         AddHandler Me.Load, AddressOf PictureViewer_Load
     End Sub
 
+    ' Loads the picture, sizes it to the workspace and remembers the starting form so Reset and Fit
+    ' can return to it. One zoom step is a tenth of the starting form.
+    Private Sub PictureViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        mImage = New Bitmap(mImageFileName)
+        PictBox.Image = mImage
+        If mTitle <> "" Then Me.Text = mTitle
+        mLandscape = mImage.Width >= mImage.Height
+        mZoomH = CInt(Me.Height / 10)
+        mZoomW = CInt(Me.Width / 10)
+        mInitFormSize = Me.Size
+        mMyInitialLocation = Me.Location
+        SetAspectRatio()
+        AddHandler Workspace.Resize, Sub() SetAspectRatio()
+
+        btnSmaller.Enabled = btnSmallerAccess()
+        btnBigger.Enabled = btnBiggerAccess()
+    End Sub
+
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         ' Hiding first takes the window off screen before Dispose tears down the form and its
         ' controls.
