@@ -323,11 +323,11 @@ Partial Public Class frmMain
         ' Repeats until no file with the built name exists in Directory.
         Do
             ' Timer gives the seconds since midnight, with a fractional part.
-            dblTime = Timer
+            dblTime = DateAndTime.Timer
             ' Year minus 2000, month and day are appended without zero padding.
             TempFilename = CStr(CInt(Year(Now)) - 2000)
             TempFilename &= CStr(Month(Now))
-            TempFilename &= CStr(Day(Now))
+            TempFilename &= CStr(DateAndTime.Day(Now))
             ' CStr uses the culture's decimal separator, so both "." and "," are split on; only
             ' the digits after the separator are appended, and a whole-number Timer adds nothing.
             TimeData = CStr(dblTime).Split(New Char() {"."c, ","c})

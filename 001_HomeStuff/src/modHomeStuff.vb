@@ -164,7 +164,7 @@ Module modHomeStuff
 
         If IO.File.Exists(MYPATH & "\Data\HomeStuff.dat") Then
             Try
-                IO.File.Copy(MYPATH & "\Data\HomeStuff.dat", MYPATH & "\data\HomeStuff.bak", True)
+                IO.File.Copy(MYPATH & "\Data\HomeStuff.dat", MYPATH & "\Data\HomeStuff.bak", True)
                 Splash.lblRegistered.Text = "Creating settings..."
                 System.Windows.Forms.Application.DoEvents()
                 APPSETTINGS = New Settings
