@@ -44,6 +44,11 @@ Namespace Global.System.Data.OleDb
             OleDbType = dataType
         End Sub
 
+        Public Sub New(name As String, value As Object)
+            ParameterName = name
+            Me.Value = value
+        End Sub
+
         ''' <summary>Precision and scale are not kept: SQLite stores numbers without them.</summary>
         Public Sub New(parameterName As String, dbType As OleDbType, size As Integer, direction As ParameterDirection,
                        isNullable As Boolean, precision As Byte, scale As Byte, srcColumn As String,
