@@ -83,7 +83,7 @@ Partial Public Class frmMain
         'Add any initialization after the InitializeComponent() call
 
         'My Main Module procedure that I run to initialize the variables etc.
-        main()
+        modHomeStuff.main()
 
     End Sub
 
