@@ -96,8 +96,8 @@ Public Class swDirPicker
     End Sub
 
     ''' <summary>
-    ''' Children are named by folder name only, so nod.FullPath rebuilds the disk path from the
-    ''' drive root; each child gets a placeholder so it can be opened too.
+    ''' Children are named by folder name only, so NodePath rebuilds the disk path from the drive
+    ''' root; each child gets a placeholder so it can be opened too.
     ''' </summary>
     Private Sub AddFolders(ByVal nod As TreeNode)
 
@@ -105,7 +105,7 @@ Public Class swDirPicker
         Dim dnode As TreeNode
 
         With nod
-            For Each sDir In IO.Directory.GetDirectories(nod.FullPath)
+            For Each sDir In IO.Directory.GetDirectories(NodePath(nod))
                 dnode = nod.Nodes.Add(IO.Path.GetFileName(sDir))
                 dnode.Tag = ItemType.Directory
                 dnode.Nodes.Add(DUMMY)
@@ -113,6 +113,15 @@ Public Class swDirPicker
         End With
 
     End Sub
+
+    ''' <summary>
+    ''' Joins each folder name to its parent's path. FullPath would put PathSeparator after a drive
+    ''' root that already ends in one, and "/\etc" is no folder under Mono.
+    ''' </summary>
+    Private Function NodePath(ByVal nod As TreeNode) As String
+        If nod.Parent Is Nothing Then Return nod.Text
+        Return IO.Path.Combine(NodePath(nod.Parent), nod.Text)
+    End Function
 
     Private Sub swDirPicker_AfterSelect(ByVal sender As Object, ByVal e As System. _
                                         Windows.Forms.TreeViewEventArgs) _
@@ -131,7 +140,7 @@ Public Class swDirPicker
                         ' N/A
                     Case ItemType.Directory
                         ' A folder node stores its full path and counts as selected.
-                        dir = New DirectoryInfo(.FullPath)
+                        dir = New DirectoryInfo(NodePath(e.Node))
                         msDirName = dir.FullName
                         mbDirSelected = True
                     Case Else
