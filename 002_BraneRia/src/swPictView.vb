@@ -35,8 +35,9 @@ Public Class swPictView
         AddHandler Me.Load, AddressOf PictureViewer_Load
     End Sub
 
-    ' Loads the picture, sizes it to the workspace and remembers the starting form so Reset and Fit
-    ' can return to it. One zoom step is a tenth of the starting form.
+    ' Loads the picture, sizes it to the workspace and remembers the starting size for Reset, and the
+    ' screen's top left corner for Fit, whose form is as wide as the screen. One zoom step is a
+    ' tenth of the starting form.
     Private Sub PictureViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         mImage = New Bitmap(mImageFileName)
         PictBox.Image = mImage
@@ -45,7 +46,7 @@ Public Class swPictView
         mZoomH = CInt(Me.Height / 10)
         mZoomW = CInt(Me.Width / 10)
         mInitFormSize = Me.Size
-        mMyInitialLocation = Me.Location
+        mMyInitialLocation = Screen.PrimaryScreen.WorkingArea.Location
         SetAspectRatio()
         AddHandler Workspace.Resize, Sub() SetAspectRatio()
 
