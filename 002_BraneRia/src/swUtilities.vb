@@ -60,11 +60,11 @@ Public Class swUtilities
             mHeight = ImageHeight
             Return
         End If
-        ' The longer side sets the scale: 800x600 into 200x200 gives Ratio 4 and a 200x150
-        ' thumbnail, and 600x800 gives 150x200.
-        If ImageWidth >= ImageHeight Then ' Landscape
+        ' The side that overflows the box more sets the scale: 800x600 into 200x200 gives Ratio 4
+        ' and a 200x150 thumbnail, 600x800 gives 150x200, and 400x300 into 200x100 gives 133x100.
+        If ImageWidth / mWidth >= ImageHeight / mHeight Then ' Landscape
             Ratio = ImageWidth / mWidth
-        ElseIf ImageWidth < ImageHeight Then 'Portrait
+        Else 'Portrait
             Ratio = ImageHeight / mHeight
         End If
         mWidth = CInt(ImageWidth / Ratio)
