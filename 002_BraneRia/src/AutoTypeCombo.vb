@@ -71,15 +71,15 @@ Public Class AutoTypeCombo
             Case Chr(29) To Chr(126) 'a character that is normally displayed
 
                 ' On the first key the buffer becomes that character with the caret after it.
-                ' Later keys keep only the buffer left of the caret and append the key, so typing
-                ' over a selected tail replaces it; e.g. buffer "ab", caret 2, key "x" gives "abx"
+                ' Later keys keep only the text left of the caret and append the key, so typing
+                ' over a selected tail replaces it; e.g. text "abc", caret 2, key "x" gives "abx"
                 ' and caret 3.
                 If mKeyBuffer = "" Then
                     mKeyBuffer = e.KeyChar
                     iPosStart = 1
                 Else
                     Console.WriteLine("TextBox Value: " + me.Text)
-                    mKeyBuffer = mKeyBuffer.Substring(0, SelectionStart) + _
+                    mKeyBuffer = Text.Substring(0, SelectionStart) + _
                                  e.KeyChar
                     iPosStart = SelectionStart + 1
                 End If
