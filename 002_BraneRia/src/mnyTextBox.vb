@@ -44,9 +44,11 @@ Public Class mnyTextBox
         Dim AllowedChars As String = "0123456789."
 
         Dim CharIndex As Integer = AllowedChars.IndexOf( e.KeyChar )
+        ' The key replaces the selected text, so a selected period does not count.
+        Dim KeptText As String = Me.Text.Remove(Me.SelectionStart, Me.SelectionLength)
 
         ' If the character is pressed other than the allowed chars or more than one period, backspace is OK
-        If (AllowedChars.IndexOf( e.KeyChar ) < 0 Or (e.KeyChar = "." And Me.MoreThanOnePeriod( Me.Text ) = True)) AndAlso e.KeyChar <> Chr(8) Then
+        If (AllowedChars.IndexOf( e.KeyChar ) < 0 Or (e.KeyChar = "." And Me.MoreThanOnePeriod( KeptText ) = True)) AndAlso e.KeyChar <> Chr(8) Then
             e.Handled = True
         End If
 

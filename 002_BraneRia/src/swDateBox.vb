@@ -32,10 +32,12 @@ Public Class swDateBox
         Dim AllowedChars As String = "0123456789/"
 
         Dim CharIndex As Integer = AllowedChars.IndexOf( e.KeyChar )
+        ' The key replaces the selected text, so only the text outside the selection is counted.
+        Dim KeptText As String = Me.Text.Remove(Me.SelectionStart, Me.SelectionLength)
 
         ' If the character is pressed other than the allowed chars or more than two slashes, backspace is OK
-        If (AllowedChars.IndexOf( e.KeyChar ) < 0 Or (e.KeyChar = "/" And Me.MoreThanTwoSlashes( Me.Text ))  Or _
-            Me.Text.Length >= 10) AndAlso e.KeyChar <> Chr(8) Then
+        If (AllowedChars.IndexOf( e.KeyChar ) < 0 Or (e.KeyChar = "/" And Me.MoreThanTwoSlashes( KeptText ))  Or _
+            KeptText.Length >= 10) AndAlso e.KeyChar <> Chr(8) Then
             e.Handled = True
         End If
 
