@@ -85,9 +85,8 @@ namespace C1InstallerClass
 
                     foreach (String DirEntry in DirEntries)
                     {
-                        // The match is on the end of the full path, so any subfolder whose name
-                        // ends in "Data" is kept, not only one named exactly Data.
-                        if (!DirEntry.EndsWith("Data"))
+                        // Only the subfolder named exactly Data is kept.
+                        if (Path.GetFileName(DirEntry) != "Data")
                         {
                             // Each deletion is caught on its own, so one locked folder is reported
                             // and the loop goes on with the rest.
