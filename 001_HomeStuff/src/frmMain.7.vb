@@ -374,7 +374,7 @@ Partial Public Class frmMain
         If CDec(txtRepValue.Text) > 1999999.99 Then
             MsgBox("Sorry,Value must be less than 2 million.")
             e.Cancel = True
-        Else
+        ElseIf DSinvItem.selInvItem.Count > 0 Then
             DSinvItem.selInvItem(0).RepValue = txtRepValue.Value
             DSinvItem.selInvItem(0).RepValDt = Today
         End If
@@ -390,7 +390,7 @@ Partial Public Class frmMain
         If CDec(txtPrice.Text) > 1999999.99 Then
             MsgBox("Sorry,Value must be less than 2 million.")
             e.Cancel = True
-        Else
+        ElseIf DSinvItem.selInvItem.Count > 0 Then
             DSinvItem.selInvItem(0).PurchPrice = txtPrice.Value
             If txtRepValue.Value = 0 Then
                 txtRepValue.Value = txtPrice.Value
