@@ -37,28 +37,28 @@ Partial Class frmAbout
         Me.lblVersion.Location = New System.Drawing.Point(8, 16)
         Me.lblVersion.Name = "lblVersion"
         Me.lblVersion.Size = New System.Drawing.Size(304, 20)
-        Me.lblVersion.TabIndex = 0
+        Me.lblVersion.TabIndex = 3
         '
         'lblCopyright
         '
         Me.lblCopyright.Location = New System.Drawing.Point(8, 40)
         Me.lblCopyright.Name = "lblCopyright"
         Me.lblCopyright.Size = New System.Drawing.Size(304, 20)
-        Me.lblCopyright.TabIndex = 1
+        Me.lblCopyright.TabIndex = 4
         '
         'lblRegistered
         '
         Me.lblRegistered.Location = New System.Drawing.Point(8, 72)
         Me.lblRegistered.Name = "lblRegistered"
         Me.lblRegistered.Size = New System.Drawing.Size(304, 20)
-        Me.lblRegistered.TabIndex = 2
+        Me.lblRegistered.TabIndex = 5
         '
         'btnBuy
         '
         Me.btnBuy.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.btnBuy.Location = New System.Drawing.Point(8, 112)
         Me.btnBuy.Name = "btnBuy"
-        Me.btnBuy.TabIndex = 3
+        Me.btnBuy.TabIndex = 1
         Me.btnBuy.Text = "Buy"
         '
         'btnRegister
@@ -66,7 +66,7 @@ Partial Class frmAbout
         Me.btnRegister.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.btnRegister.Location = New System.Drawing.Point(88, 112)
         Me.btnRegister.Name = "btnRegister"
-        Me.btnRegister.TabIndex = 4
+        Me.btnRegister.TabIndex = 2
         Me.btnRegister.Text = "Register"
         '
         'btnOK
@@ -75,7 +75,7 @@ Partial Class frmAbout
         Me.btnOK.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.btnOK.Location = New System.Drawing.Point(237, 112)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.TabIndex = 5
+        Me.btnOK.TabIndex = 0
         Me.btnOK.Text = "OK"
         '
         'frmAbout

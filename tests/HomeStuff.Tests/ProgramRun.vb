@@ -1,0 +1,77 @@
+''' <summary>
+''' Runs HomeStuff.exe as a user does: in a folder of its own with a data file made from the
+''' committed schema, under Mono on the test's display (xvfb-run), driven with xdotool. Every
+''' window Mono makes, controls included, is named by its text, so a window's name is what shows.
+''' </summary>
+Friend Class ProgramRun
+    Implements IDisposable
+
+    Friend ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "HomeStuff-" & Guid.NewGuid().ToString("N"))
+    Friend Program As Process
+
+    Friend ReadOnly Property DataFile As String
+        Get
+            Return Path.Combine(Folder, "Data", "HomeStuff.dat")
+        End Get
+    End Property
+
+    ''' <summary>A folder with the program and, with a data file, a fresh Data/HomeStuff.dat.</summary>
+    Friend Sub New(Optional ByVal WithDataFile As Boolean = True)
+        Dim here As String = AppDomain.CurrentDomain.BaseDirectory
+        Directory.CreateDirectory(Path.Combine(Folder, "Data"))
+        For Each name As String In {"HomeStuff.exe", "BraneRia.dll", "CrystalDecisions.dll"}
+            File.Copy(Path.Combine(here, name), Path.Combine(Folder, name))
+        Next
+        If WithDataFile Then Sql("") ' the schema alone
+    End Sub
+
+    ''' <summary>Runs SQL on the data file with the sqlite3 shell, after the schema when the file is new.</summary>
+    Friend Function Sql(ByVal statements As String) As String
+        Dim schema As String = If(File.Exists(DataFile), "", File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HomeStuff.sql")))
+        Return Shell("sqlite3", """" & DataFile & """", schema & statements)
+    End Function
+
+    Friend Sub Start()
+        Dim info As New ProcessStartInfo("mono", "HomeStuff.exe") With {.WorkingDirectory = Folder, .UseShellExecute = False}
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Program = Process.Start(info)
+    End Sub
+
+    ''' <summary>Waits until a window of that name shows; False when none does in time.</summary>
+    Friend Function WaitWindow(ByVal name As String, Optional ByVal seconds As Integer = 30) As Boolean
+        Return Shell("timeout", seconds & " xdotool search --sync --onlyvisible --name """ & name & """", "") <> ""
+    End Function
+
+    Friend Function WindowShows(ByVal name As String) As Boolean
+        Return Shell("xdotool", "search --onlyvisible --name """ & name & """", "") <> ""
+    End Function
+
+    ''' <summary>Types keys (xdotool's names: Return, ctrl+q ...) into the window that has the focus.</summary>
+    Friend Sub Keys(ByVal ParamArray names() As String)
+        For Each name As String In names
+            Shell("xdotool", "key " & name, "")
+            Threading.Thread.Sleep(300)
+        Next
+    End Sub
+
+    Friend Function Ended(Optional ByVal seconds As Integer = 30) As Boolean
+        Return Program.WaitForExit(seconds * 1000)
+    End Function
+
+    Private Shared Function Shell(ByVal command As String, ByVal arguments As String, ByVal input As String) As String
+        Dim info As New ProcessStartInfo(command, arguments) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}
+        Using p As Process = Process.Start(info)
+            p.StandardInput.Write(input)
+            p.StandardInput.Close()
+            Dim output As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output.Trim()
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Program IsNot Nothing AndAlso Not Program.HasExited Then Program.Kill()
+        Directory.Delete(Folder, True)
+    End Sub
+
+End Class

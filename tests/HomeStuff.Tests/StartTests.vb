@@ -1,0 +1,69 @@
+''' <summary>
+''' Issue 3's jobs, from the program's start: the start itself, the evaluation period and the exit.
+''' </summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub MissingDataFileIsReportedAndEnds()
+        Using run As New ProgramRun(WithDataFile:=False)
+            run.Start()
+            Assert.True(run.WaitWindow("Catastrophic error!"))
+            run.Keys("Return")
+            Assert.True(run.Ended())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FirstStartMakesTheSettingsAndOpensOnTheEmptyGrid()
+        Using run As New ProgramRun()
+            run.Start()
+            Assert.True(run.WaitWindow("EVALUATION: 30 days remaining"))
+            run.Keys("Return")
+            Assert.True(run.WaitWindow("^Information$"))
+            Assert.StartsWith(Today.ToString("yyyy-MM-dd"), run.Sql("SELECT dtValue FROM Settings WHERE KeyName = 'FirstUseDate';"))
+            Assert.Equal("1|0|1", run.Sql("SELECT group_concat(blnValue, '|') FROM (SELECT blnValue FROM Settings WHERE KeyName IN ('GenThumbNails', 'SuppressGraphics', 'ToolTips') ORDER BY KeyName);"))
+            Assert.True(Directory.Exists(Path.Combine(run.Folder, "Data", "Pictures")))
+            Assert.True(Directory.Exists(Path.Combine(run.Folder, "Data", "Receipts")))
+            run.Keys("ctrl+q")
+            Assert.True(run.Ended())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExitScramblesTheDataFileAndTheNextStartRestoresIt()
+        Using run As New ProgramRun()
+            run.Sql("INSERT INTO invItem (Description, invTypesID, invLocsID, invRoomsID, invMfgID, invPosID) VALUES ('Lamp', 100000, 100000, 100000, 100000, 100000);")
+            run.Start()
+            Assert.True(run.WaitWindow("EVALUATION"))
+            run.Keys("Return")
+            Assert.True(run.WaitWindow("^Information$"))
+            run.Keys("ctrl+q")
+            Assert.True(run.Ended())
+            Assert.NotEqual("SQLite format 3", Text.Encoding.ASCII.GetString(File.ReadAllBytes(run.DataFile), 0, 15))
+
+            run.Start()
+            Assert.True(run.WaitWindow("EVALUATION"))
+            run.Keys("Return")
+            Assert.True(run.WaitWindow("^Information$"))
+            Assert.Equal("Lamp", run.Sql("SELECT Description FROM invItem;"))
+            run.Keys("ctrl+q")
+            Assert.True(run.Ended())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExpiredEvaluationShowsAboutAndCloses()
+        Using run As New ProgramRun()
+            run.Sql("INSERT INTO Settings (KeyName, dtValue) VALUES ('FirstUseDate', '" & Today.AddDays(-31).ToString("yyyy-MM-dd HH:mm:ss") & "');")
+            run.Start()
+            Assert.True(run.WaitWindow("EVALUATION EXPIRED"))
+            run.Keys("Return")
+            Assert.True(run.WaitWindow("About HomeStuff"))
+            run.Keys("Return")
+            Assert.True(run.WaitWindow("Exiting"))
+            run.Keys("Return")
+            Assert.True(run.Ended())
+        End Using
+    End Sub
+
+End Class
