@@ -1,0 +1,66 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts HomeStuff in this process as its Sub Main does (a new frmMain, whose constructor runs
+''' modHomeStuff.main), on a fresh data file, and answers the message boxes it shows. modHomeStuff
+''' takes its folder (MYPATH, STROLEDBCN) from the current directory once, so every test in this
+''' process shares one folder. The program's own exit (End) would end the test run: the forms are
+''' left open, not closed.
+''' </summary>
+Friend Module InProcess
+
+    Friend ReadOnly Folder As String = MakeFolder()
+    ''' <summary>The texts of the message boxes answered since the last start, in order.</summary>
+    Friend ReadOnly MessageTexts As New List(Of String)
+    ''' <summary>The button that answers a message box; the first button when it has none of that text.</summary>
+    Friend Answer As String = "OK"
+    Private WithEvents Answerer As Timer
+
+    Private Function MakeFolder() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "HomeStuff-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(dir, "Data"))
+        Directory.SetCurrentDirectory(dir)
+        Return dir
+    End Function
+
+    ''' <summary>A new data file from the schema, then any SQL given, through the sqlite3 shell.</summary>
+    Friend Sub NewDataFile(Optional ByVal statements As String = "")
+        Dim dataFile As String = Path.Combine(Folder, "Data", "HomeStuff.dat")
+        File.Delete(dataFile)
+        Dim info As New ProcessStartInfo("sqlite3", """" & dataFile & """") With {.UseShellExecute = False, .RedirectStandardInput = True}
+        Using p As Process = Process.Start(info)
+            p.StandardInput.Write(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HomeStuff.sql")) & statements)
+            p.StandardInput.Close()
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    ''' <summary>Starts the program on a new data file and shows its main window.</summary>
+    Friend Function StartProgram(Optional ByVal statements As String = "") As frmMain
+        NewDataFile(statements)
+        MessageTexts.Clear()
+        Answer = "OK"
+        If Answerer Is Nothing Then
+            Answerer = New Timer With {.Interval = 100}
+            Answerer.Start()
+        End If
+        Dim main As New frmMain
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ' Mono's message box is a form of its own (MessageBoxForm) that keeps its text in msgbox_text.
+    Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If box.Visible AndAlso box.GetType().Name = "MessageBoxForm" Then
+                MessageTexts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                Dim buttons As List(Of Button) = box.Controls.OfType(Of Button)().ToList()
+                Dim button As Button = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer)
+                If button Is Nothing Then button = buttons.First()
+                button.PerformClick()
+            End If
+        Next
+    End Sub
+
+End Module
