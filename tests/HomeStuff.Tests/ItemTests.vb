@@ -1,0 +1,138 @@
+''' <summary>
+''' Issue 4's jobs, from the program's start: the inventory jobs of the main window, driven through
+''' frmMain as a user does (focus a field, type, move on, click), checked in the grid, the status bar
+''' and the database.
+''' </summary>
+Public Class ItemTests
+
+    ' Lookup rows: manufacturer 1, retailer 1, types 1 Lamp (Generic) and 2 Album (Music), locations
+    ' 1 House and 2 Garage, rooms 1 Kitchen and 2 Attic.
+    Private Const Lookups As String =
+        "INSERT INTO invMfg (mfgName) VALUES ('Acme'); INSERT INTO invPOS (posName) VALUES ('Shop');" &
+        "INSERT INTO invTypes (typeName, invCatsID) VALUES ('Lamp', 0), ('Album', 1);" &
+        "INSERT INTO invLocs (locName) VALUES ('House'), ('Garage'); INSERT INTO invRooms (roomName) VALUES ('Kitchen'), ('Attic');"
+
+    ' Three items: a lamp in the house kitchen, an album in the garage attic, a chair in the house attic.
+    Private Const Items As String = Lookups &
+        "INSERT INTO invItem (Description, PurchPrice, RepValue, PurchDt, WarrantyDt, Notes, invTypesID, invCatsID, invLocsID, invRoomsID, invMfgID, invPosID, newItem) VALUES " &
+        "('Lamp', 10, 12, '2020-01-02 00:00:00', '2020-01-02 00:00:00', NULL, 1, 0, 1, 1, 1, 1, 1)," &
+        "('Blue album', 20, 25, '2020-01-02 00:00:00', '2021-01-02 00:00:00', 'signed', 2, 1, 2, 2, 1, 1, 1)," &
+        "('Chair', 30, 40, '2020-01-02 00:00:00', '2020-01-02 00:00:00', NULL, 1, 0, 1, 2, 1, 1, 0);"
+
+    Private Shared Function Sql(ByVal query As String) As String
+        Dim info As New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, "Data", "HomeStuff.dat") & """ """ & query & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p As Process = Process.Start(info)
+            Dim text As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text.Trim()
+        End Using
+    End Function
+
+    ''' <summary>Gives a control the focus (the last one validates as it loses it) and sets its text.</summary>
+    Private Shared Sub Type(ByVal box As Control, ByVal text As String)
+        box.Focus()
+        Application.DoEvents()
+        box.Text = text
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a button as the mouse does: it takes the focus first, so the field left validates.</summary>
+    Private Shared Sub Click(ByVal button As Button)
+        button.Focus()
+        Application.DoEvents()
+        button.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The replacement-value box, the one entry field the form keeps Private.</summary>
+    Private Shared Function RepValue(ByVal main As frmMain) As Control
+        Return CType(GetType(frmMain).GetField("_txtRepValue", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main), Control)
+    End Function
+
+    Private Shared Function GridColumn(ByVal main As frmMain, ByVal column As String) As String
+        Return String.Join("|", main.DSinvItem.MainView.Rows.Cast(Of DataRow)().Select(Function(r) r(column).ToString()))
+    End Function
+
+    <Fact>
+    Public Sub NewItemIsSavedWithItsFieldsAndShownInTheGrid()
+        Dim main As frmMain = StartProgram(Lookups)
+        main.mnuInsertItem.PerformClick()
+        Assert.Equal("Save", main.btnUpdate.Text)
+        Assert.Equal("", main.txtDescription.Text)
+        Click(main.btnUpdate)
+        Assert.Contains("must not be left blank", main.ErrorProvider.GetError(main.txtDescription))
+        Assert.Equal("0", Sql("SELECT COUNT(*) FROM invItem;"))
+
+        Type(main.txtDescription, "Desk lamp")
+        Type(main.txtModel, "M-1")
+        Type(main.txtSerial, "S-2")
+        Type(main.txtPrice, "25.50")
+        Type(RepValue(main), "30")
+        Type(main.txtNotes, "brass")
+        Type(main.txtWrtyNotes, "two years")
+        main.dtpPurchase.Value = #3/4/2021#
+        main.dtpWarranty.Value = #3/4/2023#
+        main.cboMfg.swSelectValue("1")
+        main.cboRetailer.swSelectValue("1")
+        main.cboTypes.swSelectValue("2")
+        main.cboLocs.swSelectValue("2")
+        main.cboRooms.swSelectValue("1")
+        Click(main.btnUpdate)
+
+        Assert.Equal("Desk lamp|M-1|S-2|25.5|30|2021-03-04|2023-03-04|brass|two years|2|1|2|1|1|1",
+                     Sql("SELECT Description, Model, SerialNumber, PurchPrice, RepValue, date(PurchDt), date(WarrantyDt), Notes, WrtyNotes, invTypesID, invCatsID, invLocsID, invRoomsID, invMfgID, invPosID FROM invItem;"))
+        Assert.Equal("Update", main.btnUpdate.Text)
+        Assert.Equal("Desk lamp", GridColumn(main, "Description"))
+        Assert.Equal("||*|*", GridColumn(main, "PFlag") & "|" & GridColumn(main, "RFlag") & "|" & GridColumn(main, "NFlag") & "|" & GridColumn(main, "WFlag"))
+        Assert.Contains("1 / ", main.StatusBar1.Panels(2).Text)
+        Assert.Contains("25.50", main.StatusBar1.Panels(2).Text)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingARowFillsTheEntryFields()
+        Dim main As frmMain = StartProgram(Items)
+        Assert.Equal("Blue album|Chair|Lamp", GridColumn(main, "Description"))
+        main.DataGrid1.CurrentCell = New DataGridCell(1, 1)
+        Application.DoEvents()
+        Assert.Equal("Chair", main.txtDescription.Text)
+        Assert.Equal(30D, main.txtPrice.Value)
+        Assert.Equal("House|Attic|Lamp|Acme|Shop", String.Join("|", main.cboLocs.Text, main.cboRooms.Text, main.cboTypes.Text, main.cboMfg.Text, main.cboRetailer.Text))
+        Assert.False(main.chkNew.Checked)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub ChangedFieldsAreWrittenBackAndAnUnchangedRowSavesAgain()
+        Dim main As frmMain = StartProgram(Items)
+        main.DataGrid1.CurrentCell = New DataGridCell(1, 1)
+        Application.DoEvents()
+        Type(main.txtDescription, "Oak chair")
+        main.cboRooms.swSelectValue("1")
+        Click(main.btnUpdate)
+        Assert.Equal("Oak chair|1", Sql("SELECT Description, invRoomsID FROM invItem WHERE invItemID = 3;"))
+        Assert.Equal("Blue album|Lamp|Oak chair", GridColumn(main, "Description"))
+        Assert.Equal("Oak chair", main.txtDescription.Text)
+        Click(main.btnUpdate)
+        Assert.Equal("Oak chair|1", Sql("SELECT Description, invRoomsID FROM invItem WHERE invItemID = 3;"))
+        Assert.Empty(MessageTexts)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DeleteTakesTheItemAwayOnlyAfterYes()
+        Dim main As frmMain = StartProgram(Items)
+        main.DataGrid1.CurrentCell = New DataGridCell(1, 1)
+        Application.DoEvents()
+        Answer = "No"
+        Click(main.btnDelete)
+        Assert.Equal("3", Sql("SELECT COUNT(*) FROM invItem;"))
+        Answer = "Yes"
+        Click(main.btnDelete)
+        Assert.Equal("Are you sure you want to delete this item from your inventory?", MessageTexts.Last())
+        Assert.Equal("Blue album|Lamp", Sql("SELECT group_concat(Description, '|') FROM (SELECT Description FROM invItem ORDER BY Description);"))
+        Assert.Equal("Blue album|Lamp", GridColumn(main, "Description"))
+        main.Hide()
+    End Sub
+
+End Class
