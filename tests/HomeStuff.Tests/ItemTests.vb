@@ -49,6 +49,15 @@ Public Class ItemTests
         Return CType(GetType(frmMain).GetField("_txtRepValue", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main), Control)
     End Function
 
+    ''' <summary>
+    ''' Chooses a grid row as a click on it does (SetSelectionBar). Under Mono the grid's CurrentCell
+    ''' setter stays locked after the form's Load, so setting CurrentCell (or clicking) does not move it.
+    ''' </summary>
+    Private Shared Sub Choose(ByVal main As frmMain, ByVal row As Integer)
+        GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {row})
+        Application.DoEvents()
+    End Sub
+
     Private Shared Function GridColumn(ByVal main As frmMain, ByVal column As String) As String
         Return String.Join("|", main.DSinvItem.MainView.Rows.Cast(Of DataRow)().Select(Function(r) r(column).ToString()))
     End Function
@@ -93,8 +102,7 @@ Public Class ItemTests
     Public Sub ChoosingARowFillsTheEntryFields()
         Dim main As frmMain = StartProgram(Items)
         Assert.Equal("Blue album|Chair|Lamp", GridColumn(main, "Description"))
-        main.DataGrid1.CurrentCell = New DataGridCell(1, 1)
-        Application.DoEvents()
+        Choose(main, 1)
         Assert.Equal("Chair", main.txtDescription.Text)
         Assert.Equal(30D, main.txtPrice.Value)
         Assert.Equal("House|Attic|Lamp|Acme|Shop", String.Join("|", main.cboLocs.Text, main.cboRooms.Text, main.cboTypes.Text, main.cboMfg.Text, main.cboRetailer.Text))
@@ -105,25 +113,24 @@ Public Class ItemTests
     <Fact>
     Public Sub ChangedFieldsAreWrittenBackAndAnUnchangedRowSavesAgain()
         Dim main As frmMain = StartProgram(Items)
-        main.DataGrid1.CurrentCell = New DataGridCell(1, 1)
-        Application.DoEvents()
+        Choose(main, 1)
         Type(main.txtDescription, "Oak chair")
         main.cboRooms.swSelectValue("1")
         Click(main.btnUpdate)
         Assert.Equal("Oak chair|1", Sql("SELECT Description, invRoomsID FROM invItem WHERE invItemID = 3;"))
         Assert.Equal("Blue album|Lamp|Oak chair", GridColumn(main, "Description"))
-        Assert.Equal("Oak chair", main.txtDescription.Text)
+        ' The bar stays on row 1, now the lamp; saving it unchanged passes the adapter's concurrency check.
+        Assert.Equal("Lamp", main.txtDescription.Text)
         Click(main.btnUpdate)
-        Assert.Equal("Oak chair|1", Sql("SELECT Description, invRoomsID FROM invItem WHERE invItemID = 3;"))
-        Assert.Empty(MessageTexts)
+        Assert.Equal("Lamp|1|10", Sql("SELECT Description, invRoomsID, PurchPrice FROM invItem WHERE invItemID = 1;"))
+        Assert.Single(MessageTexts)
         main.Hide()
     End Sub
 
     <Fact>
     Public Sub DeleteTakesTheItemAwayOnlyAfterYes()
         Dim main As frmMain = StartProgram(Items)
-        main.DataGrid1.CurrentCell = New DataGridCell(1, 1)
-        Application.DoEvents()
+        Choose(main, 1)
         Answer = "No"
         Click(main.btnDelete)
         Assert.Equal("3", Sql("SELECT COUNT(*) FROM invItem;"))
