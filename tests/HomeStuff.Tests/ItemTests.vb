@@ -142,4 +142,85 @@ Public Class ItemTests
         main.Hide()
     End Sub
 
+    ''' <summary>Picks a value in a filter selector and commits it, as a choice from its list does.</summary>
+    Private Shared Sub Pick(ByVal box As ComboBox, ByVal value As String)
+        DirectCast(box, BraneRia.AutoTypeCombo).swSelectValue(value)
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub FiltersAndSearchNarrowTheGridAndResetClearsThem()
+        Dim main As frmMain = StartProgram(Items)
+        Assert.Equal("Viewing ALL items", main.StatusBar1.Panels(1).Text)
+        Pick(main.cboFilterLocation, "1")
+        Assert.Equal("Chair|Lamp", GridColumn(main, "Description"))
+        Assert.Matches("^ ?2 / .*40\.00 / .*52\.00$", main.StatusBar1.Panels(1).Text)
+        Pick(main.cboFilterRooms, "2")
+        Assert.Equal("Chair", GridColumn(main, "Description"))
+        Assert.True(main.btnResetFilter.Visible)
+        Click(main.btnResetFilter)
+        Assert.Equal("Blue album|Chair|Lamp", GridColumn(main, "Description"))
+        Assert.Equal("Viewing ALL items", main.StatusBar1.Panels(1).Text)
+        Pick(main.cboFilterItemTypes, "1")
+        Assert.Equal("Chair|Lamp", GridColumn(main, "Description"))
+        Click(main.btnResetFilter)
+        Pick(main.cboFilterCategories, " 1")
+        Assert.Equal("Blue album", GridColumn(main, "Description"))
+        Click(main.btnResetFilter)
+        Type(main.txtSearch, "album")
+        Click(main.btnSearchGo)
+        Assert.Equal("Blue album", GridColumn(main, "Description"))
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub NewManufacturerRetailerAndTypeAreAddedWithTheirIDs()
+        Dim main As frmMain = StartProgram(Lookups)
+        Dim dialogs As New Timer With {.Interval = 100}
+        AddHandler dialogs.Tick, Sub()
+                                     For Each types As frmItemTypes In Application.OpenForms.OfType(Of frmItemTypes)().Where(Function(d) d.Visible).ToList()
+                                         types.rdoMusic.Checked = True
+                                         types.Button2.PerformClick()
+                                     Next
+                                 End Sub
+        dialogs.Start()
+        main.mnuInsertItem.PerformClick()
+        Answer = "Yes"
+        Type(main.txtDescription, "Vase")
+        Type(main.cboMfg, "Zeta")
+        Type(main.cboRetailer, "Market")
+        Type(main.cboTypes, "Record")
+        Type(main.txtModel, "")
+        dialogs.Dispose()
+        Assert.Equal("2|Zeta|2", Sql("SELECT invMfgID, mfgName FROM invMfg WHERE invMfgID = 2;") & "|" & CStr(main.cboMfg.SelectedValue))
+        Assert.Equal("3|Record|1", Sql("SELECT invTypesID, typeName, invCatsID FROM invTypes WHERE invTypesID = 3;"))
+        Assert.Contains("Are you sure you want to add ""Market"" to the selections available in this Selector?", MessageTexts)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub ViewMenuTogglesAreKeptInTheSettings()
+        Dim main As frmMain = StartProgram(Items)
+        Choose(main, 0)
+        Dim before As String = Sql("SELECT group_concat(blnValue, '|') FROM (SELECT blnValue FROM Settings WHERE KeyName IN ('GenThumbNails', 'StatusBarTips', 'ToolTips') ORDER BY KeyName);")
+        main.mnuToolTips.PerformClick()
+        main.mnuStatusBar.PerformClick()
+        main.mnuGenThumbNails.PerformClick()
+        Assert.NotEqual(before, Sql("SELECT group_concat(blnValue, '|') FROM (SELECT blnValue FROM Settings WHERE KeyName IN ('GenThumbNails', 'StatusBarTips', 'ToolTips') ORDER BY KeyName);"))
+        Assert.Equal(main.mnuToolTips.Checked, main.ToolTip.Active)
+        Assert.Equal(APPSETTINGS.blnKey("StatusBarTips"), main.mnuStatusBar.Checked)
+        main.mnuShowMore.PerformClick()
+        Assert.Equal("Show Less", main.btnExpand.Text)
+        Assert.Equal(280, main.pnlTabStrip.Height)
+        main.Width += 100
+        main.mnuResetWindow.PerformClick()
+        Assert.Equal(168, main.pnlTabStrip.Height)
+        main.mnuToolTips.PerformClick()
+        main.mnuStatusBar.PerformClick()
+        main.mnuGenThumbNails.PerformClick()
+        Assert.Equal(before, Sql("SELECT group_concat(blnValue, '|') FROM (SELECT blnValue FROM Settings WHERE KeyName IN ('GenThumbNails', 'StatusBarTips', 'ToolTips') ORDER BY KeyName);"))
+        main.Hide()
+    End Sub
+
 End Class
