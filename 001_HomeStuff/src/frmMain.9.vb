@@ -62,7 +62,7 @@ Partial Public Class frmMain
         Path.GetExtension(SourceFileName))
         ' Chooses the column by exact string equality of folders: a source in PicturesDir is a
         ' picture, and any other folder counts as a receipt.
-        FilePIC = (SourcePath = CStr(APPSETTINGS("PicturesDir")) & "\")
+        FilePIC = (SourcePath = Path.GetDirectoryName(CStr(APPSETTINGS("PicturesDir")) & "\") & "\")
 
         'see if setting a new file destroys a record
         If FilePIC And Not DSinvItem.selInvItem(0).IsPictureURINull _
@@ -245,7 +245,7 @@ Partial Public Class frmMain
                FilePIC As Boolean
 
         ShortFileName = Path.GetFileName(FileName)
-        FilePIC = (SourcePath = CStr(APPSETTINGS("PicturesDir")) & "\")
+        FilePIC = (SourcePath = Path.GetDirectoryName(CStr(APPSETTINGS("PicturesDir")) & "\") & "\")
         With DSinvItem.selInvItem(0)
 
             If SetNull Then
@@ -279,7 +279,7 @@ Partial Public Class frmMain
         Dim BMP As Bitmap
         ' Image.FromFile keeps the file open while the image is alive, which is one reason a later
         ' File.Delete can throw.
-        BMP = CType(Image.FromFile(FileName), Bitmap)
+        BMP = CType(Image.FromFile(Path.GetFullPath(FileName)), Bitmap)
         Dim origWidth As Integer = BMP.Size.Width
         Dim origHeight As Integer = BMP.Size.Height
 

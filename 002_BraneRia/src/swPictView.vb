@@ -39,7 +39,7 @@ Public Class swPictView
     ' screen's top left corner for Fit, whose form is as wide as the screen. One zoom step is a
     ' tenth of the starting form.
     Private Sub PictureViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        mImage = New Bitmap(mImageFileName)
+        mImage = New Bitmap(IO.Path.GetFullPath(mImageFileName))
         PictBox.Image = mImage
         If mTitle <> "" Then Me.Text = mTitle
         mLandscape = mImage.Width >= mImage.Height
