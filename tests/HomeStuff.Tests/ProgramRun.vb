@@ -37,13 +37,18 @@ Friend Class ProgramRun
         Program = Process.Start(info)
     End Sub
 
-    ''' <summary>Waits until a window of that name shows; False when none does in time.</summary>
+    ''' <summary>Waits until a window of the program's with that name shows; False when none does in time.</summary>
     Friend Function WaitWindow(ByVal name As String, Optional ByVal seconds As Integer = 30) As Boolean
-        Return Shell("timeout", seconds & " xdotool search --sync --onlyvisible --name """ & name & """", "") <> ""
+        Dim deadline As Date = Now.AddSeconds(seconds)
+        Do
+            If WindowShows(name) Then Return True
+            Threading.Thread.Sleep(300)
+        Loop While Now < deadline
+        Return False
     End Function
 
     Friend Function WindowShows(ByVal name As String) As Boolean
-        Return Shell("xdotool", "search --onlyvisible --name """ & name & """", "") <> ""
+        Return Shell("xdotool", "search --pid " & Program.Id & " --onlyvisible --name """ & name & """", "") <> ""
     End Function
 
     ''' <summary>Types keys (xdotool's names: Return, ctrl+q ...) into the window that has the focus.</summary>
@@ -53,6 +58,22 @@ Friend Class ProgramRun
             Threading.Thread.Sleep(300)
         Next
     End Sub
+
+    ''' <summary>Presses Return once a message box's OK button shows.</summary>
+    Friend Function PressOK() As Boolean
+        If Not WaitWindow("^OK$") Then Return False
+        Keys("Return")
+        Return True
+    End Function
+
+    ''' <summary>Quits with ctrl+q, again while the main window has not yet taken the keys.</summary>
+    Friend Function Quit() As Boolean
+        For tries As Integer = 1 To 5
+            Keys("ctrl+q")
+            If Ended(5) Then Return True
+        Next
+        Return False
+    End Function
 
     Friend Function Ended(Optional ByVal seconds As Integer = 30) As Boolean
         Return Program.WaitForExit(seconds * 1000)

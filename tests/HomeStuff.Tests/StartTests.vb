@@ -8,7 +8,7 @@ Public Class StartTests
         Using run As New ProgramRun(WithDataFile:=False)
             run.Start()
             Assert.True(run.WaitWindow("Catastrophic error!"))
-            run.Keys("Return")
+            Assert.True(run.PressOK())
             Assert.True(run.Ended())
         End Using
     End Sub
@@ -18,14 +18,13 @@ Public Class StartTests
         Using run As New ProgramRun()
             run.Start()
             Assert.True(run.WaitWindow("EVALUATION: 30 days remaining"))
-            run.Keys("Return")
+            Assert.True(run.PressOK())
             Assert.True(run.WaitWindow("^Information$"))
             Assert.StartsWith(Today.ToString("yyyy-MM-dd"), run.Sql("SELECT dtValue FROM Settings WHERE KeyName = 'FirstUseDate';"))
             Assert.Equal("1|0|1", run.Sql("SELECT group_concat(blnValue, '|') FROM (SELECT blnValue FROM Settings WHERE KeyName IN ('GenThumbNails', 'SuppressGraphics', 'ToolTips') ORDER BY KeyName);"))
             Assert.True(Directory.Exists(Path.Combine(run.Folder, "Data", "Pictures")))
             Assert.True(Directory.Exists(Path.Combine(run.Folder, "Data", "Receipts")))
-            run.Keys("ctrl+q")
-            Assert.True(run.Ended())
+            Assert.True(run.Quit())
         End Using
     End Sub
 
@@ -35,19 +34,17 @@ Public Class StartTests
             run.Sql("INSERT INTO invItem (Description, invTypesID, invLocsID, invRoomsID, invMfgID, invPosID) VALUES ('Lamp', 100000, 100000, 100000, 100000, 100000);")
             run.Start()
             Assert.True(run.WaitWindow("EVALUATION"))
-            run.Keys("Return")
+            Assert.True(run.PressOK())
             Assert.True(run.WaitWindow("^Information$"))
-            run.Keys("ctrl+q")
-            Assert.True(run.Ended())
+            Assert.True(run.Quit())
             Assert.NotEqual("SQLite format 3", Text.Encoding.ASCII.GetString(File.ReadAllBytes(run.DataFile), 0, 15))
 
             run.Start()
             Assert.True(run.WaitWindow("EVALUATION"))
-            run.Keys("Return")
+            Assert.True(run.PressOK())
             Assert.True(run.WaitWindow("^Information$"))
             Assert.Equal("Lamp", run.Sql("SELECT Description FROM invItem;"))
-            run.Keys("ctrl+q")
-            Assert.True(run.Ended())
+            Assert.True(run.Quit())
         End Using
     End Sub
 
@@ -57,11 +54,11 @@ Public Class StartTests
             run.Sql("INSERT INTO Settings (KeyName, dtValue) VALUES ('FirstUseDate', '" & Today.AddDays(-31).ToString("yyyy-MM-dd HH:mm:ss") & "');")
             run.Start()
             Assert.True(run.WaitWindow("EVALUATION EXPIRED"))
-            run.Keys("Return")
+            Assert.True(run.PressOK())
             Assert.True(run.WaitWindow("About HomeStuff"))
-            run.Keys("Return")
+            Assert.True(run.PressOK())
             Assert.True(run.WaitWindow("Exiting"))
-            run.Keys("Return")
+            Assert.True(run.PressOK())
             Assert.True(run.Ended())
         End Using
     End Sub
