@@ -429,6 +429,8 @@ Partial Public Class frmMain
         DAMainView.SelectCommand.CommandText = BuildSQLcmd("MainView")
 
         DAMainView.Fill(DSinvItem, "Mainview")
+        ' Mono's DataGrid sizes its rows only on a list reset, not on the rows Fill adds.
+        CType(BindingContext(DSinvItem.MainView), CurrencyManager).Refresh()
         Rows = DSinvItem.MainView.Rows.Count
 
         If (Rows > 0) Then
