@@ -615,8 +615,9 @@ Partial Public Class frmMain
             RefreshCompleteForm()
         End If
         StatusBar1.Panels(0).Text = ""
-        ' Clears any leftover hint and returns focus to the grid.
-        DataGrid1.Focus()
+        ' Clears any leftover hint and returns focus to the grid, when it has rows (Mono's DataGrid
+        ' throws IndexOutOfRangeException when an empty grid takes the focus).
+        If DSinvItem.MainView.Rows.Count > 0 Then DataGrid1.Focus()
     End Sub
     Private Sub mnuMaintenance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMaintenance.Click
         Dim prefsmain As New frmHsSettings
@@ -629,7 +630,7 @@ Partial Public Class frmMain
             RefreshCompleteForm()
         End If
         StatusBar1.Panels(0).Text = ""
-        DataGrid1.Focus()
+        If DSinvItem.MainView.Rows.Count > 0 Then DataGrid1.Focus()
     End Sub
 
     Private Sub mnuReports_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReports.Popup
