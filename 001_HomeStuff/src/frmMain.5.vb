@@ -377,7 +377,7 @@ Partial Public Class frmMain
                 ' Only a left click on a cell loads that item into the detail controls and turns
                 ' data entry on. A right click on a cell does nothing.
                 If (e.Button = MouseButtons.Left) Then
-                    SetSelectionBar(-1)
+                    SetSelectionBar(ht.Row)
                     SyncUnboundControls()
                     EnableDataEntry(True)
                     StatusBar1.Panels.Item(0).Text = ""

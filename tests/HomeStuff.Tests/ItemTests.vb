@@ -50,11 +50,16 @@ Public Class ItemTests
     End Function
 
     ''' <summary>
-    ''' Chooses a grid row as a click on it does (SetSelectionBar). Under Mono the grid's CurrentCell
-    ''' setter stays locked after the form's Load, so setting CurrentCell (or clicking) does not move it.
+    ''' Clicks a grid row with the left button, through the grid's own mouse-down and mouse-up. Under
+    ''' Mono the grid's CurrentCell setter stays locked after the form's Load (the first Fill's list
+    ''' reset throws inside it), so CurrentRowIndex = n does not move the row; a click does.
     ''' </summary>
     Private Shared Sub Choose(ByVal main As frmMain, ByVal row As Integer)
-        GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {row})
+        Dim cell As System.Drawing.Rectangle = main.DataGrid1.GetCellBounds(row, 5)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0)
+        For Each name As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.DataGrid1, New Object() {e})
+        Next
         Application.DoEvents()
     End Sub
 
