@@ -1,6 +1,7 @@
 ''' <summary>
-''' Prompts for a new item type's category, then hides rather than closes on either button, so the
-''' caller can still read SelectedCategory and Yes afterwards.
+''' Prompts for a new item type's category, then ends the dialog on either button by its
+''' DialogResult, which ends ShowDialog without disposing the form, so the caller can still read
+''' SelectedCategory and Yes afterwards.
 ''' </summary>
 Public Class frmItemTypes
     Inherits System.Windows.Forms.Form
@@ -43,7 +44,7 @@ Public Class frmItemTypes
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         mYesNo = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     ''' <summary>
@@ -51,7 +52,7 @@ Public Class frmItemTypes
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         mYesNo = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
 End Class

@@ -180,7 +180,7 @@ Public Class ItemTests
     End Sub
 
     <Fact>
-    Public Sub NewManufacturerRetailerAndTypeAreAddedWithTheirIDs()
+    Public Sub NewSelectorValuesAreAddedWithTheirIDsAndSavedWithTheItem()
         Dim main As frmMain = StartProgram(Lookups)
         Dim dialogs As New Timer With {.Interval = 100}
         AddHandler dialogs.Tick, Sub()
@@ -196,11 +196,15 @@ Public Class ItemTests
         Type(main.cboMfg, "Zeta")
         Type(main.cboRetailer, "Market")
         Type(main.cboTypes, "Record")
-        Type(main.txtModel, "")
+        Type(main.cboLocs, "Loft")
+        Type(main.cboRooms, "Den")
+        Click(main.btnUpdate)
         dialogs.Dispose()
-        Assert.Equal("2|Zeta|2", Sql("SELECT invMfgID, mfgName FROM invMfg WHERE invMfgID = 2;") & "|" & CStr(main.cboMfg.SelectedValue))
-        Assert.Equal("3|Record|1", Sql("SELECT invTypesID, typeName, invCatsID FROM invTypes WHERE invTypesID = 3;"))
-        Assert.Contains("Are you sure you want to add ""Market"" to the selections available in this Selector?", MessageTexts)
+        ' The type is asked for by its category dialog, the other four by a Yes/No question each.
+        Assert.Equal("Zeta|Market|Loft|Den", String.Join("|", MessageTexts.Where(Function(t) t.StartsWith("Are you sure you want to add")).Select(Function(t) t.Split(""""c)(1))))
+        Assert.Equal("2|Zeta|2|Market|3|Record|1|3|Loft|3|Den", Sql("SELECT invMfgID, mfgName FROM invMfg WHERE invMfgID = 2;") & "|" & Sql("SELECT invPosID, posName FROM invPOS WHERE invPosID = 2;") & "|" & Sql("SELECT invTypesID, typeName, invCatsID FROM invTypes WHERE invTypesID = 3;") & "|" & Sql("SELECT invLocsID, locName FROM invLocs WHERE invLocsID = 3;") & "|" & Sql("SELECT invRoomsID, roomName FROM invRooms WHERE invRoomsID = 3;"))
+        Assert.Equal("Vase|2|2|3|1|3|3", Sql("SELECT Description, invMfgID, invPosID, invTypesID, invCatsID, invLocsID, invRoomsID FROM invItem;"))
+        Assert.Equal("Update", main.btnUpdate.Text)
         main.Hide()
     End Sub
 
