@@ -50,11 +50,16 @@ Public Class ItemTests
     End Function
 
     ''' <summary>
-    ''' Chooses a grid row as a click on it does (SetSelectionBar). Under Mono the grid's CurrentCell
-    ''' setter stays locked after the form's Load, so setting CurrentCell (or clicking) does not move it.
+    ''' Clicks a grid row with the left button, through the grid's own mouse-down and mouse-up. Under
+    ''' Mono the grid's CurrentCell setter stays locked after the form's Load (the first Fill's list
+    ''' reset throws inside it), so CurrentRowIndex = n does not move the row; a click does.
     ''' </summary>
     Private Shared Sub Choose(ByVal main As frmMain, ByVal row As Integer)
-        GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {row})
+        Dim cell As System.Drawing.Rectangle = main.DataGrid1.GetCellBounds(row, 5)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0)
+        For Each name As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.DataGrid1, New Object() {e})
+        Next
         Application.DoEvents()
     End Sub
 
@@ -175,7 +180,7 @@ Public Class ItemTests
     End Sub
 
     <Fact>
-    Public Sub NewManufacturerRetailerAndTypeAreAddedWithTheirIDs()
+    Public Sub NewSelectorValuesAreAddedWithTheirIDsAndSavedWithTheItem()
         Dim main As frmMain = StartProgram(Lookups)
         Dim dialogs As New Timer With {.Interval = 100}
         AddHandler dialogs.Tick, Sub()
@@ -191,11 +196,15 @@ Public Class ItemTests
         Type(main.cboMfg, "Zeta")
         Type(main.cboRetailer, "Market")
         Type(main.cboTypes, "Record")
-        Type(main.txtModel, "")
+        Type(main.cboLocs, "Loft")
+        Type(main.cboRooms, "Den")
+        Click(main.btnUpdate)
         dialogs.Dispose()
-        Assert.Equal("2|Zeta|2", Sql("SELECT invMfgID, mfgName FROM invMfg WHERE invMfgID = 2;") & "|" & CStr(main.cboMfg.SelectedValue))
-        Assert.Equal("3|Record|1", Sql("SELECT invTypesID, typeName, invCatsID FROM invTypes WHERE invTypesID = 3;"))
-        Assert.Contains("Are you sure you want to add ""Market"" to the selections available in this Selector?", MessageTexts)
+        ' The type is asked for by its category dialog, the other four by a Yes/No question each.
+        Assert.Equal("Zeta|Market|Loft|Den", String.Join("|", MessageTexts.Where(Function(t) t.StartsWith("Are you sure you want to add")).Select(Function(t) t.Split(""""c)(1))))
+        Assert.Equal("2|Zeta|2|Market|3|Record|1|3|Loft|3|Den", Sql("SELECT invMfgID, mfgName FROM invMfg WHERE invMfgID = 2;") & "|" & Sql("SELECT invPosID, posName FROM invPOS WHERE invPosID = 2;") & "|" & Sql("SELECT invTypesID, typeName, invCatsID FROM invTypes WHERE invTypesID = 3;") & "|" & Sql("SELECT invLocsID, locName FROM invLocs WHERE invLocsID = 3;") & "|" & Sql("SELECT invRoomsID, roomName FROM invRooms WHERE invRoomsID = 3;"))
+        Assert.Equal("Vase|2|2|3|1|3|3", Sql("SELECT Description, invMfgID, invPosID, invTypesID, invCatsID, invLocsID, invRoomsID FROM invItem;"))
+        Assert.Equal("Update", main.btnUpdate.Text)
         main.Hide()
     End Sub
 
