@@ -36,11 +36,11 @@ Public Class PictureTests
     ''' <summary>Clicks a menu item while a timer answers Mono's file dialog: the file's name typed, then Open.</summary>
     Private Shared Sub ClickPicking(ByVal main As frmMain, ByVal item As MenuItem, ByVal fileName As String)
         Dim field As Func(Of String, Object) = Function(name) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main.ofd)
-        Dim dialog As New Timer With {.Interval = 100}
+        ' Answers again a second later while the dialog still shows: a first Open can come too early.
+        Dim dialog As New Timer With {.Interval = 1000}
         AddHandler dialog.Tick, Sub()
                                     Dim form As Form = TryCast(field("form"), Form)
-                                    If form Is Nothing OrElse Not form.Visible Then Exit Sub
-                                    dialog.Stop()
+                                    If form Is Nothing OrElse Not form.Visible OrElse Not form.Enabled Then Exit Sub
                                     CType(field("fileNameComboBox"), ComboBox).Text = fileName
                                     CType(field("openSaveButton"), Button).PerformClick()
                                 End Sub
