@@ -35,6 +35,16 @@ Friend Module InProcess
         End Using
     End Sub
 
+    ''' <summary>Runs a query on the data file with the sqlite3 shell; its output, trimmed.</summary>
+    Friend Function Sql(ByVal query As String) As String
+        Dim info As New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, "Data", "HomeStuff.dat") & """ """ & query & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p As Process = Process.Start(info)
+            Dim text As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text.Trim()
+        End Using
+    End Function
+
     ''' <summary>Starts the program on a new data file and shows its main window.</summary>
     Friend Function StartProgram(Optional ByVal statements As String = "") As frmMain
         NewDataFile(statements)

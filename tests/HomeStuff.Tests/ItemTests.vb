@@ -19,15 +19,6 @@ Public Class ItemTests
         "('Blue album', 20, 25, '2020-01-02 00:00:00', '2021-01-02 00:00:00', 'signed', 2, 1, 2, 2, 1, 1, 1)," &
         "('Chair', 30, 40, '2020-01-02 00:00:00', '2020-01-02 00:00:00', NULL, 1, 0, 1, 2, 1, 1, 0);"
 
-    Private Shared Function Sql(ByVal query As String) As String
-        Dim info As New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, "Data", "HomeStuff.dat") & """ """ & query & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(info)
-            Dim text As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return text.Trim()
-        End Using
-    End Function
-
     ''' <summary>Gives a control the focus (the last one validates as it loses it) and sets its text.</summary>
     Private Shared Sub Type(ByVal box As Control, ByVal text As String)
         box.Focus()

@@ -28,15 +28,6 @@ Public Class OptionsTests
         poll.Start()
     End Sub
 
-    Private Shared Function Sql(ByVal query As String) As String
-        Dim info As New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, "Data", "HomeStuff.dat") & """ """ & query & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(info)
-            Dim text As String = p.StandardOutput.ReadToEnd().Trim()
-            p.WaitForExit()
-            Return text
-        End Using
-    End Function
-
     <Fact>
     Public Sub GeneralSettingsAreShownAppliedKeptAndDefaultsRestoreTheFolders()
         Dim main As frmMain = StartProgram()

@@ -13,15 +13,6 @@ Public Class PictureTests
         "('Lamp', 10, 12, '2020-01-02 00:00:00', '2020-01-02 00:00:00', 1, 0, 1, 1, 1, 1, 1)," &
         "('Blue album', 20, 25, '2020-01-02 00:00:00', '2021-01-02 00:00:00', 2, 1, 1, 1, 1, 1, 1);"
 
-    Private Shared Function Sql(ByVal query As String) As String
-        Dim info As New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, "Data", "HomeStuff.dat") & """ """ & query & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(info)
-            Dim text As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return text.Trim()
-        End Using
-    End Function
-
     ''' <summary>Chooses a grid row as a click on it does (see ItemTests.Choose).</summary>
     Private Shared Sub Choose(ByVal main As frmMain, ByVal row As Integer)
         GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {row})
