@@ -37,10 +37,6 @@ Public Class frmHsSettings
         ToolTip.Active = APPSETTINGS.blnKey("ToolTips")
         Me.Text = "Home Stuff Preferences"
         lblMsg.Text = ""
-        ' Only 0 and 1 exist. Setting index 1 raises SelectedIndexChanged, which calls
-        ' SetSelectionBar for the Maintenance tab.
-        tabSettings.SelectedIndex = StartMode
-
         'Set values from application settings
         txtItemsPictDir.Text = APPSETTINGS.Item("PicturesDir")
         txtRcptsPictDir.Text = APPSETTINGS.Item("ReceiptsDir")
@@ -66,6 +62,10 @@ Public Class frmHsSettings
         ' The arguments are the table, its display column, its key column and the grid caption, in
         ' that order.
         LoadDGSelectors("invTYPES1", "typeName", "invTypesID", "Item Types")
+        ' Only 0 and 1 exist. Setting index 1 raises SelectedIndexChanged, which calls
+        ' SetSelectionBar for the Maintenance tab, so it comes once the grid is bound to its list
+        ' (Mono shows the form, and lets the grid take focus, before Load ends).
+        tabSettings.SelectedIndex = StartMode
 
         SetButtons()
 

@@ -19,7 +19,8 @@ Public Class OptionsTests
         Dim poll As New Timer With {.Interval = 100}
         AddHandler poll.Tick,
             Sub()
-                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                ' Mono shows a form before its Load ends (Load may run DoEvents); shown_raised is set after.
+                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(x)))
                 If f Is Nothing Then Return
                 poll.Stop()
                 poll.Dispose()
@@ -65,6 +66,48 @@ Public Class OptionsTests
         Assert.Equal(3, lines.Length)
         Assert.StartsWith("""Album"",""A- dq1dq"",""""," & 15D.ToString() & "," & 15D.ToString() & ",""" & CStr(DateValue("2022-03-04")) & """", lines(0))
         Assert.Contains(MessageTexts, Function(m) m.Contains("HomeStuff.csv"))
+        main.Hide()
+    End Sub
+
+    ''' <summary>The grid row of frmHsSettings whose name column holds the text.</summary>
+    Private Shared Function SelectorRow(ByVal f As frmHsSettings, ByVal name As String) As Integer
+        For i As Integer = 0 To f.dgSelectors.BindingContext(f.dgSelectors.DataSource, f.dgSelectors.DataMember).Count - 1
+            If f.dgSelectors.Item(i, 1).ToString() = name Then Return i
+        Next
+        Throw New ArgumentException(name)
+    End Function
+
+    <Fact>
+    Public Sub SelectorMaintenanceRenamesDeletesCleansUpAndTheMainListsFollow()
+        Dim main As frmMain = StartProgram(Items & "INSERT INTO invMfg (mfgName) VALUES ('Zenith');")
+        Answer = "Yes"
+        OnForm(Of frmHsSettings)(
+            Sub(f)
+                f.radInvLocs.Checked = True
+                f.dgSelectors.CurrentCell = New DataGridCell(SelectorRow(f, "Attic"), 1)
+                f.txtSelector.Text = "Loft"
+                f.btnSaveSelector.PerformClick()
+                f.dgSelectors.CurrentCell = New DataGridCell(SelectorRow(f, "Garage"), 1)
+                f.btnDelSelector.PerformClick()
+                f.btnUpdSelectors.PerformClick()
+                f.radInvMfg.Checked = True
+                f.btnCleanUp.PerformClick()
+                f.btnUpdSelectors.PerformClick()
+                f.radInvTypes.Checked = True
+                f.dgSelectors.CurrentCell = New DataGridCell(SelectorRow(f, "Tools"), 1)
+                f.rdoPublication.Checked = True
+                f.btnUpdSelectors.PerformClick()
+                f.btnClose.PerformClick()
+            End Sub)
+        main.mnuMaintenance.PerformClick()
+        Assert.Equal("Home|Loft", Sql("SELECT group_concat(locName, '|') FROM (SELECT locName FROM invLocs ORDER BY locName);"))
+        Assert.Equal("100000", Sql("SELECT invLocsID FROM invItem WHERE Description = 'Drill';"))
+        Assert.Contains(MessageTexts, Function(m) m.Contains("Garage"))
+        Assert.Equal("Acme", Sql("SELECT group_concat(mfgName, '|') FROM (SELECT mfgName FROM invMfg ORDER BY mfgName);"))
+        Assert.Equal("2|2", Sql("SELECT (SELECT invCatsID FROM invTypes WHERE typeName = 'Tools') || '|' || (SELECT invCatsID FROM invItem WHERE Description = 'Lamp');"))
+        Dim locations As List(Of String) = main.cboLocs.Items.Cast(Of Object)().Select(Function(o) main.cboLocs.GetItemText(o)).ToList()
+        Assert.Contains("Loft", locations)
+        Assert.DoesNotContain("Garage", locations)
         main.Hide()
     End Sub
 
