@@ -409,7 +409,7 @@ Partial Public Class frmMain
         Dim ImgWdth As Integer
         Dim picSize As Size = New Size
 
-        Dim curImage As System.Drawing.Image = System.Drawing.Image.FromFile(FileName)
+        Dim curImage As System.Drawing.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
         ImgHt = curImage.Height * 10
         ImgWdth = curImage.Width * 10
         ' Image.FromFile keeps the file locked until disposal. Disposing right after reading the

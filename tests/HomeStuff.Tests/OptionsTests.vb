@@ -111,4 +111,62 @@ Public Class OptionsTests
         main.Hide()
     End Sub
 
+    ''' <summary>
+    ''' What a report viewer shows, read from the Crystal Reports stand-in once it has painted: for
+    ''' each report row its first line's cells joined by ",", and " +picture" when it shows an image.
+    ''' </summary>
+    Private Shared Function Shown(ByVal viewer As HsRptViewer) As String
+        viewer.CRViewer.Refresh()
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim layout As Object = viewer.CRViewer.GetType().GetField("mLayout", flags).GetValue(viewer.CRViewer)
+        Dim rows As IEnumerable = CType(layout.GetType().GetField("mRows", flags).GetValue(layout), IEnumerable)
+        Return String.Join("|", rows.Cast(Of Object)().Select(
+            Function(b) String.Join(",", CType(b.GetType().GetField("Lines").GetValue(b), List(Of String()))(0)) &
+                If(CType(b.GetType().GetField("Pictures").GetValue(b), IEnumerable).Cast(Of Object)().Any(Function(p) p IsNot Nothing), " +picture", "")))
+    End Function
+
+    ''' <summary>Clicks a Reports menu item and returns what the viewer it opens shows, then closes the viewer.</summary>
+    Private Shared Function Report(ByVal item As MenuItem) As String
+        Dim text As String = Nothing
+        OnForm(Of HsRptViewer)(
+            Sub(f)
+                text = Shown(f)
+                f.Close()
+            End Sub)
+        item.PerformClick()
+        Return text
+    End Function
+
+    <Fact>
+    Public Sub ReportsShowTheirRowsInOrderAndTheMenuTogglesAreKept()
+        Dim main As frmMain = StartProgram(Items)
+        Dim settings As String = "SELECT group_concat(blnValue, '|') FROM (SELECT blnValue FROM Settings WHERE KeyName IN ('PreviewReport', 'SuppressGraphics', 'UseFilteredReporting') ORDER BY KeyName);"
+        Assert.Equal("1|0|1", Sql(settings))
+        main.mnuSetPrintPreview.PerformClick()
+        main.mnuSuppressGraphics.PerformClick()
+        main.mnuRptUseFilters.PerformClick()
+        Assert.Equal("0|1|0", Sql(settings))
+        main.mnuSetPrintPreview.PerformClick()
+        main.mnuSuppressGraphics.PerformClick()
+        Assert.Equal("1|0|0", Sql(settings))
+
+        Assert.Matches("^Album,.*\|Drill,.*\|Lamp,Tools,Home,Den,", Report(main.mnuRptByDesc))
+        Assert.Matches("^Music CD,Album,.*\|Tools,Drill,.*\|Tools,Lamp,", Report(main.mnuRptByItemType))
+        main.mnuRptUseFilters.PerformClick()
+        DirectCast(main.cboFilterLocation, BraneRia.AutoTypeCombo).swSelectValue("1")
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.cboFilterLocation, New Object() {EventArgs.Empty})
+        Assert.Matches("^Home,Den,Album,.*\|Home,Den,Lamp,[^|]*$", Report(main.mnuRptByLocation))
+
+        For Each kind As String In {"Pictures", "Receipts"}
+            Using picture As New System.Drawing.Bitmap(40, 30)
+                picture.Save(Path.Combine(Folder, "Data", kind, "lamp.png"), System.Drawing.Imaging.ImageFormat.Png)
+            End Using
+        Next
+        GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {1})
+        Application.DoEvents()
+        Assert.Equal("Description,Lamp +picture", Report(main.mnuRptItemDetail))
+        Assert.Equal("Description,Lamp +picture", Report(main.mnuItemReceipt))
+        main.Hide()
+    End Sub
+
 End Class
