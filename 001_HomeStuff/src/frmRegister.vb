@@ -19,7 +19,7 @@ Public Class frmRegister
                 ByVal e As System.EventArgs) Handles btnCancel.Click
         ' After Dispose this instance cannot be shown again, so a new frmRegister is needed each
         ' time.
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
         Me.Dispose()
     End Sub
 

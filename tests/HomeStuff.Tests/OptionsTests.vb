@@ -169,4 +169,35 @@ Public Class OptionsTests
         main.Hide()
     End Sub
 
+    <Fact>
+    Public Sub RegisterRefusesAnEmptyNameAShortCodeAndAWrongCodeAndMakesNoKey()
+        Dim main As frmMain = StartProgram()
+        Dim shown As String = Nothing
+        OnForm(Of frmAbout)(
+            Sub(about)
+                shown = about.lblRegistered.Text
+                OnForm(Of frmRegister)(
+                    Sub(f)
+                        f.btnRegister.PerformClick()
+                        f.txtName.Text = "Ann Smith"
+                        f.txtKey.Text = "12345"
+                        f.btnRegister.PerformClick()
+                        f.txtKey.Text = "ABCDEFGHIJ"
+                        f.btnRegister.PerformClick()
+                        f.btnCancel.PerformClick()
+                    End Sub)
+                about.btnRegister.PerformClick()
+                about.btnOK.PerformClick()
+            End Sub)
+        main.MenuItem4.PerformClick()
+        Assert.Contains("EVALUATION", shown)
+        Dim texts As List(Of String) = MessageTexts.Select(Function(m) Text.RegularExpressions.Regex.Replace(m, "\s+", " ")).ToList()
+        Assert.Contains(texts, Function(m) m.Contains("You must enter your name"))
+        Assert.Contains(texts, Function(m) m.Contains("does not contain enough characters"))
+        Assert.Contains(texts, Function(m) m.Contains("problem with reconciling your name"))
+        Assert.Equal("", Sql("SELECT coalesce(strValue, '') FROM Settings WHERE KeyName = 'RegisteredKey';"))
+        Assert.True(main.MenuItem4.Visible)
+        main.Hide()
+    End Sub
+
 End Class
