@@ -13,7 +13,7 @@ Public Class PictureTests
         "('Lamp', 10, 12, '2020-01-02 00:00:00', '2020-01-02 00:00:00', 1, 0, 1, 1, 1, 1, 1)," &
         "('Blue album', 20, 25, '2020-01-02 00:00:00', '2021-01-02 00:00:00', 2, 1, 1, 1, 1, 1, 1);"
 
-    ''' <summary>Chooses a grid row as a click on it does (see ItemTests.Choose).</summary>
+    ''' <summary>Chooses a grid row through frmMain's SetSelectionBar, which a click on the row ends in.</summary>
     Private Shared Sub Choose(ByVal main As frmMain, ByVal row As Integer)
         GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {row})
         Application.DoEvents()
