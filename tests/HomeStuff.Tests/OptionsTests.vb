@@ -15,12 +15,12 @@ Public Class OptionsTests
         "('Album', 'A, ""1""', 2, 1, 1, 2, 100000, 100000, 15, 15, '2022-03-04 00:00:00', '2022-03-04 00:00:00', NULL, NULL);"
 
     ''' <summary>Runs act on the next form of type T that shows (a modal one included), once.</summary>
-    Private Shared Sub OnForm(Of T As Form)(ByVal act As Action(Of T))
+    Private Shared Sub OnForm(Of T As Form)(ByVal act As Action(Of T), Optional ByVal which As Func(Of T, Boolean) = Nothing)
         Dim poll As New Timer With {.Interval = 100}
         AddHandler poll.Tick,
             Sub()
                 ' Mono shows a form before its Load ends (Load may run DoEvents); shown_raised is set after.
-                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(x)))
+                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(x)) AndAlso (which Is Nothing OrElse which(x)))
                 If f Is Nothing Then Return
                 poll.Stop()
                 poll.Dispose()
@@ -150,6 +150,17 @@ Public Class OptionsTests
         main.mnuSuppressGraphics.PerformClick()
         Assert.Equal("1|0|0", Sql(settings))
 
+        ' Preview off: the report goes to the print dialog, where Cancel prints nothing.
+        main.mnuSetPrintPreview.PerformClick()
+        Dim dialog As String = Nothing
+        OnForm(Of Form)(
+            Sub(f)
+                dialog = f.GetType().Name & " " & f.Text
+                f.DialogResult = DialogResult.Cancel
+            End Sub, Function(f) Not TypeOf f Is frmMain)
+        main.mnuRptByDesc.PerformClick()
+        Assert.Matches("Print", dialog)
+        main.mnuSetPrintPreview.PerformClick()
         Assert.Matches("^Album,.*\|Drill,.*\|Lamp,Tools,Home,Den,", Report(main.mnuRptByDesc))
         Assert.Matches("^Music CD,Album,.*\|Tools,Drill,.*\|Tools,Lamp,", Report(main.mnuRptByItemType))
         main.mnuRptUseFilters.PerformClick()
