@@ -177,6 +177,10 @@ Public Class OptionsTests
         Application.DoEvents()
         Assert.Equal("Description,Lamp +picture", Report(main.mnuRptItemDetail))
         Assert.Equal("Description,Lamp +picture", Report(main.mnuItemReceipt))
+        ' The folder is shared by every test in this process.
+        For Each kind As String In {"Pictures", "Receipts"}
+            File.Delete(Path.Combine(Folder, "Data", kind, "lamp.png"))
+        Next
         main.Hide()
     End Sub
 
