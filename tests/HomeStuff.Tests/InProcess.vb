@@ -60,6 +60,19 @@ Friend Module InProcess
         Return main
     End Function
 
+    ''' <summary>Picks a value in a filter selector and commits it, as a choice from its list does.</summary>
+    Friend Sub Pick(ByVal box As ComboBox, ByVal value As String)
+        DirectCast(box, BraneRia.AutoTypeCombo).swSelectValue(value)
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Chooses a grid row through frmMain's SetSelectionBar, which a click on the row ends in.</summary>
+    Friend Sub SelectRow(ByVal main As frmMain, ByVal row As Integer)
+        GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {row})
+        Application.DoEvents()
+    End Sub
+
     ' Mono's message box is a form of its own (MessageBoxForm) that keeps its text in msgbox_text.
     Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
         For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()

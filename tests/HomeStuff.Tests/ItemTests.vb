@@ -138,13 +138,6 @@ Public Class ItemTests
         main.Hide()
     End Sub
 
-    ''' <summary>Picks a value in a filter selector and commits it, as a choice from its list does.</summary>
-    Private Shared Sub Pick(ByVal box As ComboBox, ByVal value As String)
-        DirectCast(box, BraneRia.AutoTypeCombo).swSelectValue(value)
-        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub FiltersAndSearchNarrowTheGridAndResetClearsThem()
         Dim main As frmMain = StartProgram(Items)

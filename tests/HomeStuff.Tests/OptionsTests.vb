@@ -164,8 +164,7 @@ Public Class OptionsTests
         Assert.Matches("^Album,.*\|Drill,.*\|Lamp,Tools,Home,Den,", Report(main.mnuRptByDesc))
         Assert.Matches("^Music CD,Album,.*\|Tools,Drill,.*\|Tools,Lamp,", Report(main.mnuRptByItemType))
         main.mnuRptUseFilters.PerformClick()
-        DirectCast(main.cboFilterLocation, BraneRia.AutoTypeCombo).swSelectValue("1")
-        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.cboFilterLocation, New Object() {EventArgs.Empty})
+        Pick(main.cboFilterLocation, "1")
         Assert.Matches("^Home,Den,Album,.*\|Home,Den,Lamp,[^|]*$", Report(main.mnuRptByLocation))
 
         For Each kind As String In {"Pictures", "Receipts"}
@@ -173,8 +172,7 @@ Public Class OptionsTests
                 picture.Save(Path.Combine(Folder, "Data", kind, "lamp.png"), System.Drawing.Imaging.ImageFormat.Png)
             End Using
         Next
-        GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {1})
-        Application.DoEvents()
+        SelectRow(main, 1)
         Assert.Equal("Description,Lamp +picture", Report(main.mnuRptItemDetail))
         Assert.Equal("Description,Lamp +picture", Report(main.mnuItemReceipt))
         ' The folder is shared by every test in this process.

@@ -13,12 +13,6 @@ Public Class PictureTests
         "('Lamp', 10, 12, '2020-01-02 00:00:00', '2020-01-02 00:00:00', 1, 0, 1, 1, 1, 1, 1)," &
         "('Blue album', 20, 25, '2020-01-02 00:00:00', '2021-01-02 00:00:00', 2, 1, 1, 1, 1, 1, 1);"
 
-    ''' <summary>Chooses a grid row through frmMain's SetSelectionBar, which a click on the row ends in.</summary>
-    Private Shared Sub Choose(ByVal main As frmMain, ByVal row As Integer)
-        GetType(frmMain).GetMethod("SetSelectionBar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {row})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Opens a context menu as a right click does, so it sets its items.</summary>
     Private Shared Sub Popup(ByVal menu As ContextMenu)
         GetType(ContextMenu).GetMethod("OnPopup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(menu, New Object() {EventArgs.Empty})
@@ -56,7 +50,7 @@ Public Class PictureTests
         Dim receipts As String = Path.Combine(Folder, "Data", "Receipts")
         Dim red As Integer = System.Drawing.Color.Red.ToArgb()
         Dim main As frmMain = StartProgram(Items)
-        Choose(main, 0)
+        SelectRow(main, 0)
         main.mnuShowMore.PerformClick()
         Assert.NotEqual(red, Colour(main.pbItem))
 
@@ -88,7 +82,7 @@ Public Class PictureTests
 
         ' Copy, then Paste onto the lamp: a copy of the file under a new name of its own.
         main.cmMnuItemCopy.PerformClick()
-        Choose(main, 1)
+        SelectRow(main, 1)
         Popup(main.cmItemPic)
         Assert.True(main.cmMnuItemPaste.Enabled)
         main.cmMnuItemPaste.PerformClick()
@@ -111,7 +105,7 @@ Public Class PictureTests
         ' A file gone from PicturesDir, and Generate Thumbnails off, show the placeholders.
         File.Delete(Path.Combine(pictures, albumPicture))
         main.mnuGenThumbNails.PerformClick()
-        Choose(main, 0)
+        SelectRow(main, 0)
         Assert.NotEqual(red, Colour(main.pbItem))
         Assert.NotEqual(System.Drawing.Color.Lime.ToArgb(), Colour(main.pbReceipt))
         main.mnuGenThumbNails.PerformClick()
