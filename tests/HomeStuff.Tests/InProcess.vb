@@ -28,21 +28,27 @@ Friend Module InProcess
         Dim dataFile As String = Path.Combine(Folder, "Data", "HomeStuff.dat")
         File.Delete(dataFile)
         Dim info As New ProcessStartInfo("sqlite3", """" & dataFile & """") With {.UseShellExecute = False, .RedirectStandardInput = True}
-        Using p As Process = Process.Start(info)
-            p.StandardInput.Write(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HomeStuff.sql")) & statements)
-            p.StandardInput.Close()
-            p.WaitForExit()
-        End Using
+        Dim p As Object = StartProcess(info)
+        p.StandardInput.Write(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HomeStuff.sql")) & statements)
+        p.StandardInput.Close()
+        p.WaitForExit()
     End Sub
 
     ''' <summary>Runs a query on the data file with the sqlite3 shell; its output, trimmed.</summary>
     Friend Function Sql(ByVal query As String) As String
         Dim info As New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, "Data", "HomeStuff.dat") & """ """ & query & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(info)
-            Dim text As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return text.Trim()
-        End Using
+        Dim p As Object = StartProcess(info)
+        Dim text As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return text.Trim()
+    End Function
+
+    ''' <summary>
+    ''' Starts a program with the framework's Process, late bound: the name Process also means
+    ''' HomeStuff's stand-in here (BC30560).
+    ''' </summary>
+    Friend Function StartProcess(ByVal info As ProcessStartInfo) As Object
+        Return GetType(ProcessStartInfo).Assembly.GetType("System.Diagnostics.Process").GetMethod("Start", New Type() {GetType(ProcessStartInfo)}).Invoke(Nothing, New Object() {info})
     End Function
 
     ''' <summary>Starts the program on a new data file and shows its main window.</summary>

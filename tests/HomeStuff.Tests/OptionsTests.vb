@@ -213,4 +213,37 @@ Public Class OptionsTests
         main.Hide()
     End Sub
 
+    <Fact>
+    Public Sub HelpReadMeWebAndBuyAreHandedToTheDesktopAndTheProgramGoesOn()
+        Dim bin As String = Directory.CreateDirectory(Path.Combine(Folder, "bin")).FullName
+        Dim opened As String = Path.Combine(Folder, "opened.txt")
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & opened & """" & vbLf)
+        StartProcess(New ProcessStartInfo("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """")).WaitForExit()
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & oldPath)
+        Try
+            Dim main As frmMain = StartProgram()
+            main.mnuHelp.PerformClick()
+            main.mnuReadMe.PerformClick()
+            main.mnuBraneriaWeb.PerformClick()
+            OnForm(Of frmAbout)(
+                Sub(about)
+                    about.btnBuy.PerformClick()
+                    about.btnOK.PerformClick()
+                End Sub)
+            main.mnuAbout.PerformClick()
+            Dim deadline As Date = Now.AddSeconds(10)
+            While Now < deadline AndAlso (Not File.Exists(opened) OrElse File.ReadAllLines(opened).Length < 4)
+                Threading.Thread.Sleep(100)
+            End While
+            Dim names() As String = File.ReadAllLines(opened)
+            Assert.Equal({"HomeStuff.chm", "file://" & Folder & "/ReadMe.htm", "http://www.vendor.example"}, names.Take(3))
+            Assert.StartsWith("https://", names(3))
+            Assert.True(main.Visible)
+            main.Hide()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+        End Try
+    End Sub
+
 End Class

@@ -7,7 +7,7 @@ Friend Class ProgramRun
     Implements IDisposable
 
     Friend ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "HomeStuff-" & Guid.NewGuid().ToString("N"))
-    Friend Program As Process
+    Friend Program As Object ' the framework's Process, late bound (see StartProcess)
 
     Friend ReadOnly Property DataFile As String
         Get
@@ -34,7 +34,7 @@ Friend Class ProgramRun
     Friend Sub Start()
         Dim info As New ProcessStartInfo("mono", "HomeStuff.exe") With {.WorkingDirectory = Folder, .UseShellExecute = False}
         info.EnvironmentVariables("MONO_IOMAP") = "all"
-        Program = Process.Start(info)
+        Program = StartProcess(info)
     End Sub
 
     ''' <summary>Waits until a window of the program's with that name shows; False when none does in time.</summary>
@@ -59,10 +59,17 @@ Friend Class ProgramRun
         Next
     End Sub
 
-    ''' <summary>Presses Return once a message box's OK button shows.</summary>
-    Friend Function PressOK() As Boolean
+    ''' <summary>
+    ''' Presses Return once a message box's OK button shows; with click, clicks that button of this
+    ''' program's instead, as the keys go to the window with the focus, maybe another program's.
+    ''' </summary>
+    Friend Function PressOK(Optional ByVal click As Boolean = False) As Boolean
         If Not WaitWindow("^OK$") Then Return False
-        Keys("Return")
+        If click Then
+            Shell("xdotool", "search --pid " & Program.Id & " --onlyvisible --name ^OK$ mousemove --window %1 5 5 click 1", "")
+        Else
+            Keys("Return")
+        End If
         Return True
     End Function
 
@@ -81,13 +88,12 @@ Friend Class ProgramRun
 
     Private Shared Function Shell(ByVal command As String, ByVal arguments As String, ByVal input As String) As String
         Dim info As New ProcessStartInfo(command, arguments) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(info)
-            p.StandardInput.Write(input)
-            p.StandardInput.Close()
-            Dim output As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return output.Trim()
-        End Using
+        Dim p As Object = StartProcess(info)
+        p.StandardInput.Write(input)
+        p.StandardInput.Close()
+        Dim output As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return output.Trim()
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -49,6 +49,26 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub SecondStartSaysItIsAlreadyRunningAndEndsWhileTheFirstGoesOn()
+        Using run As New ProgramRun()
+            run.Start()
+            Assert.True(run.WaitWindow("EVALUATION"))
+            Assert.True(run.PressOK())
+            Assert.True(run.WaitWindow("^Information$"))
+            Dim first As Object = run.Program
+            run.Start()
+            ' The box "HomeStuff is already running..." (its title: HomeStuff), before any splash.
+            Dim said As Boolean = run.WaitWindow("^HomeStuff$") AndAlso Not run.WindowShows("EVALUATION") AndAlso run.PressOK(click:=True)
+            Dim ended As Boolean = run.Ended()
+            If Not ended Then run.Program.Kill()
+            run.Program = first
+            Assert.True(said And ended)
+            Assert.False(first.HasExited)
+            Assert.True(run.Quit())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExpiredEvaluationShowsAboutAndCloses()
         Using run As New ProgramRun()
             run.Sql("INSERT INTO Settings (KeyName, dtValue) VALUES ('FirstUseDate', '" & Today.AddDays(-31).ToString("yyyy-MM-dd HH:mm:ss") & "');")
