@@ -436,12 +436,13 @@ Public Class frmHsSettings
     Private Sub btnDelSelector_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelSelector.Click
         Dim iKeyValue As Integer = 0
         iKeyValue = CInt(dgSelectors.Item(dgSelectors.CurrentRowIndex, 0).ToString)
+        ' The bar moves to the row above. When the first row is removed, CurrentRowIndex - 1 is
+        ' -1, which SetSelectionBar treats as keeping the current row. It moves before the row
+        ' leaves the view: Mono's grid keeps its current row past the end when the last one goes.
+        SetSelectionBar(dgSelectors.CurrentRowIndex - 1)
         MarkItemForDeletion(iKeyValue)
         SetButtons()
         dgSelectors.Focus()
-        ' The bar moves to the row above. When the first row is removed, CurrentRowIndex - 1 is
-        ' -1, which SetSelectionBar treats as keeping the current row.
-        SetSelectionBar(dgSelectors.CurrentRowIndex - 1)
         RESETMAINFORM = True
     End Sub
 

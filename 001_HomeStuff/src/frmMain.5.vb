@@ -51,6 +51,9 @@ Partial Public Class frmMain
         LoadAutoTypeCombo(cboRooms, "Rooms", False)
 
         '-Setup Datagrid
+        ' The grid is read-only, so its view offers no new row: with no rows shown, Mono's DataGrid
+        ' then has no cell to edit when it takes the focus.
+        DSinvItem.MainView.DefaultView.AllowNew = False
         If DSinvItem.selInvItem.Count > 0 Then
             ' Runs only when selInvItem already holds a row. The unbound controls are synced
             ' first, then row 0 is put into edit mode; with an empty table both steps are skipped.

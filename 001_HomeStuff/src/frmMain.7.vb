@@ -383,7 +383,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same ceiling as the replacement value. On acceptance the price is written to the loaded row,
     ''' and a replacement value still at zero is seeded from it: entering 150 while the replacement
-    ''' value shows 0 sets that box to 150.
+    ''' value shows 0 sets that box, and the row, to 150.
     ''' </summary>
     Private Sub txtPrice_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPrice.Validating
         'Code for validation checking when the field loses focus.
@@ -394,6 +394,7 @@ Partial Public Class frmMain
             DSinvItem.selInvItem(0).PurchPrice = txtPrice.Value
             If txtRepValue.Value = 0 Then
                 txtRepValue.Value = txtPrice.Value
+                DSinvItem.selInvItem(0).RepValue = txtPrice.Value
             End If
         End If
     End Sub

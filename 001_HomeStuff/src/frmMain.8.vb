@@ -304,7 +304,9 @@ Partial Public Class frmMain
         Dim DataType As String
         Dim sLine As String
         ' Runs whatever select text DAReports1 currently holds, so after a filtered report the
-        ' export follows the same filter.
+        ' export follows the same filter. Reports1 has no key, so it is cleared first, as the
+        ' reports do, or Fill would add every row again.
+        DSinvItem.Reports1.Clear()
         DAReports1.Fill(DSinvItem, "Reports1")
         sLine = ""
         For Each ItemRow In DSinvItem.Tables("Reports1").Rows

@@ -95,6 +95,32 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub APriceAloneIsSavedAsTheReplacementValueToo()
+        Dim main As frmMain = StartProgram(Lookups)
+        main.mnuInsertItem.PerformClick()
+        Type(main.txtDescription, "Stool")
+        For Each box As BraneRia.AutoTypeCombo In {main.cboMfg, main.cboRetailer, main.cboTypes, main.cboLocs, main.cboRooms}
+            box.swSelectValue("1")
+        Next
+        Type(main.txtPrice, "450.50")
+        Click(main.btnUpdate)
+        Assert.Equal("450.5|450.5", Sql("SELECT PurchPrice, RepValue FROM invItem;"))
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub ASearchThatFindsNothingShowsAnEmptyGridThatTakesAClick()
+        Dim main As frmMain = StartProgram(Items)
+        Type(main.txtSearch, "zzz")
+        Click(main.btnSearchGo)
+        Assert.Equal(0, main.DSinvItem.MainView.Rows.Count)
+        main.DataGrid1.Focus() ' as a click on the grid gives it
+        Application.DoEvents()
+        Assert.True(main.Visible)
+        main.Hide()
+    End Sub
+
+    <Fact>
     Public Sub ChoosingARowFillsTheEntryFields()
         Dim main As frmMain = StartProgram(Items)
         Assert.Equal("Blue album|Chair|Lamp", GridColumn(main, "Description"))

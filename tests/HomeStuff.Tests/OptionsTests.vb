@@ -56,11 +56,12 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
-    Public Sub ExportWritesALineAnItemOnTheDesktopAndSaysSo()
+    Public Sub ExportWritesALineAnItemOnTheDesktopEachTimeAndSaysSo()
         Dim desktop As String = Path.Combine(Folder, "Desktop")
         Directory.CreateDirectory(desktop)
         Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", desktop)
         Dim main As frmMain = StartProgram(Items)
+        main.mnuExportCSV.PerformClick()
         main.mnuExportCSV.PerformClick()
         Dim lines As String() = File.ReadAllLines(Path.Combine(desktop, "HomeStuff.csv"))
         Assert.Equal(3, lines.Length)
@@ -108,6 +109,31 @@ Public Class OptionsTests
         Dim locations As List(Of String) = main.cboLocs.Items.Cast(Of Object)().Select(Function(o) main.cboLocs.GetItemText(o)).ToList()
         Assert.Contains("Loft", locations)
         Assert.DoesNotContain("Garage", locations)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub RemovingTheLastSelectorOfAListKeepsTheDialogAndSavesTheRest()
+        Dim main As frmMain = StartProgram(Items)
+        Answer = "Yes"
+        Dim last As String = Nothing, shownAfter As Integer = -1, stillOpen As Boolean
+        OnForm(Of frmHsSettings)(
+            Sub(f)
+                f.radInvLocs.Checked = True
+                Dim rows As Integer = f.dgSelectors.BindingContext(f.dgSelectors.DataSource, f.dgSelectors.DataMember).Count
+                last = f.dgSelectors.Item(rows - 1, 1).ToString()
+                f.dgSelectors.CurrentCell = New DataGridCell(rows - 1, 1)
+                f.btnDelSelector.PerformClick()
+                shownAfter = f.dgSelectors.BindingContext(f.dgSelectors.DataSource, f.dgSelectors.DataMember).Count
+                stillOpen = f.Visible
+                f.btnUpdSelectors.PerformClick()
+                f.btnClose.PerformClick()
+            End Sub)
+        main.mnuMaintenance.PerformClick()
+        Assert.True(stillOpen)
+        Assert.Equal(2, shownAfter)
+        Assert.Equal("0", Sql("SELECT count(*) FROM invLocs WHERE locName = '" & last & "';"))
+        Assert.Equal("2", Sql("SELECT count(*) FROM invLocs;"))
         main.Hide()
     End Sub
 
