@@ -27,20 +27,23 @@ Friend Module InProcess
     Friend Sub NewDataFile(Optional ByVal statements As String = "")
         Dim dataFile As String = Path.Combine(Folder, "Data", "HomeStuff.dat")
         File.Delete(dataFile)
-        Dim info As New ProcessStartInfo("sqlite3", """" & dataFile & """") With {.UseShellExecute = False, .RedirectStandardInput = True}
-        Dim p As Object = StartProcess(info)
-        p.StandardInput.Write(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HomeStuff.sql")) & statements)
-        p.StandardInput.Close()
-        p.WaitForExit()
+        Shell("sqlite3", """" & dataFile & """", File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HomeStuff.sql")) & statements)
     End Sub
 
     ''' <summary>Runs a query on the data file with the sqlite3 shell; its output, trimmed.</summary>
     Friend Function Sql(ByVal query As String) As String
-        Dim info As New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, "Data", "HomeStuff.dat") & """ """ & query & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Return Shell("sqlite3", """" & Path.Combine(Folder, "Data", "HomeStuff.dat") & """ """ & query & """", "")
+    End Function
+
+    ''' <summary>Runs a program with its input given; its output, trimmed.</summary>
+    Friend Function Shell(ByVal command As String, ByVal arguments As String, ByVal input As String) As String
+        Dim info As New ProcessStartInfo(command, arguments) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}
         Dim p As Object = StartProcess(info)
-        Dim text As String = p.StandardOutput.ReadToEnd()
+        p.StandardInput.Write(input)
+        p.StandardInput.Close()
+        Dim output As String = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
-        Return text.Trim()
+        Return output.Trim()
     End Function
 
     ''' <summary>

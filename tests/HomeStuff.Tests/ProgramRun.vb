@@ -86,16 +86,6 @@ Friend Class ProgramRun
         Return Program.WaitForExit(seconds * 1000)
     End Function
 
-    Private Shared Function Shell(ByVal command As String, ByVal arguments As String, ByVal input As String) As String
-        Dim info As New ProcessStartInfo(command, arguments) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}
-        Dim p As Object = StartProcess(info)
-        p.StandardInput.Write(input)
-        p.StandardInput.Close()
-        Dim output As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return output.Trim()
-    End Function
-
     Public Sub Dispose() Implements IDisposable.Dispose
         If Program IsNot Nothing AndAlso Not Program.HasExited Then Program.Kill()
         Directory.Delete(Folder, True)
