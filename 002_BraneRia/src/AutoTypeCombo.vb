@@ -212,6 +212,7 @@ Public Class AutoTypeCombo
     Public Sub swClear()
         ' Empty the combo
         '—————————————————————————————————————————
+        DataSource = Nothing
         marList.Clear()
         Items.Clear()
     End Sub
@@ -228,7 +229,9 @@ Public Class AutoTypeCombo
         ' Sort the list by the Display value
         marList.Sort(New CompareCboItems)
 
-        ' Create the combo and add some items
+        ' Create the combo and add some items. marList is the same list on a second call, so it
+        ' is unbound first to be bound afresh.
+        DataSource = Nothing
         DisplayMember = "Display"
         ' These name swCboItem properties; binding happens when DataSource is set on the next
         ' line.

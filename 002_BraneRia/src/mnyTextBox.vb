@@ -21,8 +21,10 @@ Public Class mnyTextBox
 
     Property Value() As Decimal
         Get
+            ' An empty box is zero; Convert.ToDecimal throws FormatException when the formatted
+            ' text is not a number.
+            If Me.Text = "" Then Return 0
             Me.sValue = Format(Me.Text, "Standard")
-            ' Convert.ToDecimal throws FormatException when the formatted text is not a number.
             Return Convert.ToDecimal(Format(Me.Text, "Standard"))
         End Get
 

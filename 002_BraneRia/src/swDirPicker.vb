@@ -65,7 +65,8 @@ Public Class swDirPicker
 
             ' remove dummy child
             e.Node.Nodes.Clear()
-            mbDirSelected = False
+            ' The choice is dropped only when the selected folder was among the nodes removed.
+            If SelectedNode Is Nothing OrElse SelectedNode.TreeView Is Nothing Then mbDirSelected = False
             ' expand child nodes
             AddFolders(e.Node)
 

@@ -36,7 +36,10 @@ Public Class swUtilities
         ' This must run after the bitmap loads, because it reads mImage's size to rewrite mWidth
         ' and mHeight.
         Call AdjustAspectRatio() 'Modifies Width and Height
+        Dim FullSize As Bitmap = mImage
         mImage = CType(mImage.GetThumbnailImage(mWidth, mHeight, myCallBack, IntPtr.Zero), Bitmap)
+        ' The full-size bitmap is let go, and with it the file.
+        FullSize.Dispose()
 
         Return mImage
     End Function

@@ -59,6 +59,8 @@ Public Class BraneRiaTests
         Assert.Equal("Cellar", NewItem)
         Assert.True(c.swSelectValue("KI"))
         Assert.Equal("Kitchen", c.Text)
+        c.swInitialize(New ArrayList From {New swCboItem("Bedroom", "BE")})
+        Assert.Equal({"Attic", "Bedroom", "garage", "Kitchen"}, c.Items.Cast(Of swCboItem).Select(Function(i) i.Display))
         c.swClear()
         Assert.Empty(c.Items)
     End Sub
@@ -69,6 +71,8 @@ Public Class BraneRiaTests
         ShowOnForm(m)
         m.Value = 1234.5D
         Assert.Equal(1234.5D, m.Value)
+        m.Text = ""
+        Assert.Equal(0D, m.Value)
         m.Text = "12"
         Assert.False(Key(m, "5"c) Or Key(m, "."c) Or Key(m, ChrW(8)))
         Assert.True(Key(m, "a"c))
@@ -126,6 +130,7 @@ Public Class BraneRiaTests
             Node = Node.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = Part)
         Next
         p.SelectedNode = Node
+        Node.Expand()
         Assert.True(p.swDirSelected)
         Assert.Equal(Chosen, p.swDirName)
     End Sub
