@@ -226,7 +226,7 @@ Public Class frmHsSettings
         If bCheckRcptdir Then
             If Not CheckDirectory(txtRcptsPictDir.Text) Then
                 txtRcptsPictDir.Text = ""
-                b(UBound(b) + 1) = False
+                b(UBound(b)) = False
                 Me.ErrProvider.SetError(txtRcptsPictDir, MakeMessage("Please enter a valid directory for storing scans of receipts for your inventory items. Defaults are recommended.", 45))
             End If
         End If

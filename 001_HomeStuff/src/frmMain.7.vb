@@ -366,12 +366,12 @@ Partial Public Class frmMain
     ''' Refuses anything above 1999999.99 and cancels the focus change, which keeps the cursor in
     ''' the box. An accepted value is written to the loaded row together with today's date in
     ''' RepValDt, so every accepted entry restamps that date. For example, 2000000 is refused and
-    ''' 1999999.99 passes. The check reads the box's Text but stores its Value, and it needs
-    ''' selInvItem to hold a row.
+    ''' 1999999.99 passes. The check and the row both take the box's Value (0 for an empty box), and
+    ''' the row is written only when selInvItem holds one.
     ''' </summary>
     Private Sub txtRepValue_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtRepValue.Validating
         'Code for validation checking when the field loses focus.
-        If CDec(txtRepValue.Text) > 1999999.99 Then
+        If txtRepValue.Value > 1999999.99 Then
             MsgBox("Sorry,Value must be less than 2 million.")
             e.Cancel = True
         ElseIf DSinvItem.selInvItem.Count > 0 Then
@@ -387,7 +387,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub txtPrice_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPrice.Validating
         'Code for validation checking when the field loses focus.
-        If CDec(txtPrice.Text) > 1999999.99 Then
+        If txtPrice.Value > 1999999.99 Then
             MsgBox("Sorry,Value must be less than 2 million.")
             e.Cancel = True
         ElseIf DSinvItem.selInvItem.Count > 0 Then
@@ -432,9 +432,9 @@ Partial Public Class frmMain
 
         'non-negative present values
         Dim IsOK3 As Boolean = True
-        ' Zero passes; only a value below zero is flagged. CDbl converts the box's text, so the
-        ' text must be numeric.
-        If CDbl(txtPrice.Text) < 0 Then
+        ' Zero passes; only a value below zero is flagged. The box's Value is read, so an empty
+        ' box counts as zero.
+        If txtPrice.Value < 0 Then
             ErrorProvider.SetError(Me.txtPrice, MakeMessage("You must assign a positive value to the purchase price.", 45))
             Success = False
             IsOK3 = False
@@ -443,7 +443,7 @@ Partial Public Class frmMain
 
         Dim IsOK4 As Boolean = True
         ' Same rule for the replacement value.
-        If CDbl(txtRepValue.Text) < 0 Then
+        If txtRepValue.Value < 0 Then
             ErrorProvider.SetError(Me.txtRepValue, MakeMessage("You must assign a positive value to the replacement cost.", 45))
             Success = False
             IsOK4 = False
@@ -607,6 +607,7 @@ Partial Public Class frmMain
         prefsgen.StartMode = 0
         SyncUnboundControls()
         prefsgen.ShowDialog()
+        prefsgen.Dispose()
         prefsgen = Nothing
         ' Re-reads the tooltip setting after the dialog closes, since the dialog may have changed
         ' it.

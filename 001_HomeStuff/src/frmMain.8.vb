@@ -173,7 +173,7 @@ Partial Public Class frmMain
         If FileName.Length > 1 And Not APPSETTINGS.blnKey("SuppressReceipts") And File.Exists(APPSETTINGS("PicturesDir") & "\" & FileName) And Not APPSETTINGS.blnKey("SuppressGraphics") Then
             FileName = APPSETTINGS("PicturesDir") & "\" & FileName
             ' The byte array is stored in the row so the report's image field has data to show.
-            ' RejectChanges at the end undoes this assignment.
+            ' It is set back to null at the end.
             DSinvItem.Tables("selInvItem").Rows(0)("tempPicture") = GetImageFileAsBinary(FileName)
 
             ' The pixel size scaled by 10, e.g. a 640x480 image gives 6400 by 4800, in the same
@@ -218,9 +218,8 @@ Partial Public Class frmMain
             End If
         End If
         repItemReceipt.Dispose()
-        ' RejectChanges drops the tempPicture bytes written above. It also reverts any other
-        ' uncommitted edits in selInvItem.
-        DSinvItem.Tables("selInvItem").RejectChanges()
+        ' Drops the tempPicture bytes written above; the item's other edits stay.
+        DSinvItem.selInvItem(0).SettempPictureNull()
         Me.Enabled = True
         Me.Cursor = Cursors.Default
 
@@ -278,7 +277,7 @@ Partial Public Class frmMain
             End If
         End If
         repItemReceipt.Dispose()
-        DSinvItem.Tables("selInvItem").RejectChanges()
+        DSinvItem.selInvItem(0).SettempPictureNull()
         Me.Enabled = True
         Me.Cursor = Cursors.Default
 
@@ -729,8 +728,9 @@ Partial Public Class frmMain
         Dim FileBeingReplaced As Boolean
         Dim NewDestinationFileName As String
         ' Case-insensitive substring test of the file's extension against the space-separated
-        ' list. E.g. "shot.JPG" gives ".JPG", which is found, so the image branch runs.
-        If InStr(ImageExtensions.ToUpper, Path.GetExtension(ofd.FileName.ToUpper)) > 0 Then
+        ' list. E.g. "shot.JPG" gives ".JPG", which is found, so the image branch runs; a name
+        ' with no extension is not an image.
+        If Path.GetExtension(ofd.FileName) <> "" And InStr(ImageExtensions.ToUpper, Path.GetExtension(ofd.FileName.ToUpper)) > 0 Then
             ' The Title prefix decides the target folder. An existing URI marks that the item's
             ' current file will be replaced.
             If ofd.Title.StartsWith("Picture") Then

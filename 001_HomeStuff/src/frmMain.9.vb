@@ -288,19 +288,22 @@ Partial Public Class frmMain
             ' An image no larger than the box in both directions is returned at full size.
             Return BMP
         Else
-            ' A whole-number divisor comes from the longer side, and CInt rounds to the nearest
-            ' value; 1600x1200 into a 120x90 box gives 1600/120=13.33, so a divisor of 13 and a
-            ' 123x92 thumbnail.
+            ' A whole-number divisor comes from the side that overflows the box more, rounded up so
+            ' both sides fit; 1600x1200 into a 120x90 box gives 1600/120=13.33, so a divisor of 14
+            ' and a 114x86 thumbnail.
             Dim matchFactor As Integer
-            If origWidth >= origHeight Then
-                matchFactor = CInt(origWidth / thumbWidth)
-            ElseIf origWidth < origHeight Then
-                matchFactor = CInt(origHeight / thumbHeight)
+            If origWidth / thumbWidth >= origHeight / thumbHeight Then
+                matchFactor = CInt(Math.Ceiling(origWidth / thumbWidth))
+            Else
+                matchFactor = CInt(Math.Ceiling(origHeight / thumbHeight))
             End If
             thumbWidth = CInt(origWidth / matchFactor)
             thumbHeight = CInt(origHeight / matchFactor)
+            Dim FullSize As Bitmap = BMP
             BMP = CType(BMP.GetThumbnailImage(thumbWidth, thumbHeight, _
                                       myCallB, IntPtr.Zero), Bitmap)
+            ' The full-size image is let go, and with it the file.
+            FullSize.Dispose()
             Return BMP
         End If
     End Function

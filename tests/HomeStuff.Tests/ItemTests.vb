@@ -95,7 +95,7 @@ Public Class ItemTests
     End Sub
 
     <Fact>
-    Public Sub APriceAloneIsSavedAsTheReplacementValueToo()
+    Public Sub APriceAloneIsSavedAsTheReplacementValueTooAndAClearedValueAsZero()
         Dim main As frmMain = StartProgram(Lookups)
         main.mnuInsertItem.PerformClick()
         Type(main.txtDescription, "Stool")
@@ -105,6 +105,9 @@ Public Class ItemTests
         Type(main.txtPrice, "450.50")
         Click(main.btnUpdate)
         Assert.Equal("450.5|450.5", Sql("SELECT PurchPrice, RepValue FROM invItem;"))
+        Type(RepValue(main), "")
+        Click(main.btnUpdate)
+        Assert.Equal("450.5|0", Sql("SELECT PurchPrice, RepValue FROM invItem;"))
         main.Hide()
     End Sub
 

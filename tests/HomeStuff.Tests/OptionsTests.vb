@@ -201,6 +201,13 @@ Public Class OptionsTests
         SelectRow(main, 1)
         Assert.Equal("Description,Lamp +picture", Report(main.mnuRptItemDetail))
         Assert.Equal("Description,Lamp +picture", Report(main.mnuItemReceipt))
+        ' An edit left in the item before its sheet is printed stays in the item, to be saved.
+        main.txtDescription.Focus()
+        main.txtDescription.Text = "Brass lamp"
+        main.txtModel.Focus()
+        Application.DoEvents()
+        Assert.Equal("Description,Brass lamp +picture", Report(main.mnuRptItemDetail))
+        Assert.Equal("Brass lamp", main.DSinvItem.selInvItem(0).Description)
         ' The folder is shared by every test in this process.
         For Each kind As String In {"Pictures", "Receipts"}
             File.Delete(Path.Combine(Folder, "Data", kind, "lamp.png"))

@@ -44,7 +44,7 @@ Public Class PictureTests
     Public Sub PictureAndReceiptAreAddedViewedCopiedPastedAndRemoved()
         Dim source As String = Path.Combine(Folder, "photos")
         Directory.CreateDirectory(source)
-        StartProcess(New ProcessStartInfo("convert", "-size 300x200 xc:red """ & Path.Combine(source, "red.png") & """")).WaitForExit()
+        StartProcess(New ProcessStartInfo("convert", "-size 340x200 xc:red """ & Path.Combine(source, "red.png") & """")).WaitForExit()
         StartProcess(New ProcessStartInfo("convert", "-size 200x300 xc:lime """ & Path.Combine(source, "green.bmp") & """")).WaitForExit()
         Dim pictures As String = Path.Combine(Folder, "Data", "Pictures")
         Dim receipts As String = Path.Combine(Folder, "Data", "Receipts")
@@ -60,7 +60,7 @@ Public Class PictureTests
         Assert.Matches("^[0-9A-F]+\.png$", albumPicture)
         Assert.Equal(albumPicture & "|", Sql("SELECT PictureURI, ReceiptURI FROM invItem WHERE invItemID = 2;"))
         Assert.Equal(red, Colour(main.pbItem))
-        Assert.True(main.pbItem.Image.Width < 300)
+        Assert.True(main.pbItem.Image.Width <= main.pbItem.Width And main.pbItem.Image.Height <= main.pbItem.Height)
         ClickPicking(main, main.cmMnuReceiptAdd, Path.Combine(source, "green.bmp"))
         Dim albumReceipt As String = Path.GetFileName(Directory.GetFiles(receipts).Single())
         Assert.Equal(albumPicture & "|" & albumReceipt, Sql("SELECT PictureURI, ReceiptURI FROM invItem WHERE invItemID = 2;"))
@@ -78,7 +78,7 @@ Public Class PictureTests
         viewer.Start()
         main.cmMnuItemView.PerformClick()
         viewer.Dispose()
-        Assert.Equal("Blue album|300", viewed)
+        Assert.Equal("Blue album|340", viewed)
 
         ' Copy, then Paste onto the lamp: a copy of the file under a new name of its own.
         main.cmMnuItemCopy.PerformClick()
