@@ -21,9 +21,9 @@ Public Class mnyTextBox
 
     Property Value() As Decimal
         Get
-            ' An empty box is zero; Convert.ToDecimal throws FormatException when the formatted
-            ' text is not a number.
-            If Me.Text = "" Then Return 0
+            ' A box that holds no number, empty or a lone period, is zero; Format and
+            ' Convert.ToDecimal would throw on it.
+            If Not IsNumeric(Me.Text) Then Return 0
             Me.sValue = Format(Me.Text, "Standard")
             Return Convert.ToDecimal(Format(Me.Text, "Standard"))
         End Get

@@ -71,8 +71,10 @@ Public Class BraneRiaTests
         ShowOnForm(m)
         m.Value = 1234.5D
         Assert.Equal(1234.5D, m.Value)
-        m.Text = ""
-        Assert.Equal(0D, m.Value)
+        For Each NoNumber As String In {"", "."}
+            m.Text = NoNumber
+            Assert.Equal(0D, m.Value)
+        Next
         m.Text = "12"
         Assert.False(Key(m, "5"c) Or Key(m, "."c) Or Key(m, ChrW(8)))
         Assert.True(Key(m, "a"c))
