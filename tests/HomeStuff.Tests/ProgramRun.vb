@@ -37,6 +37,12 @@ Friend Class ProgramRun
         Program = StartProcess(info)
     End Sub
 
+    ''' <summary>Starts the program, answers its trial box (a window named as splash) and waits for the main window.</summary>
+    Friend Function StartToMainWindow(Optional ByVal splash As String = "EVALUATION") As Boolean
+        Start()
+        Return WaitWindow(splash) AndAlso PressOK() AndAlso WaitWindow("^Information$")
+    End Function
+
     ''' <summary>Waits until a window of the program's with that name shows; False when none does in time.</summary>
     Friend Function WaitWindow(ByVal name As String, Optional ByVal seconds As Integer = 30) As Boolean
         Dim deadline As Date = Now.AddSeconds(seconds)

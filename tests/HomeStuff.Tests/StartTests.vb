@@ -16,10 +16,7 @@ Public Class StartTests
     <Fact>
     Public Sub FirstStartMakesTheSettingsAndOpensOnTheEmptyGrid()
         Using run As New ProgramRun()
-            run.Start()
-            Assert.True(run.WaitWindow("EVALUATION: 30 days remaining"))
-            Assert.True(run.PressOK())
-            Assert.True(run.WaitWindow("^Information$"))
+            Assert.True(run.StartToMainWindow("EVALUATION: 30 days remaining"))
             Assert.StartsWith(Today.ToString("yyyy-MM-dd"), run.Sql("SELECT dtValue FROM Settings WHERE KeyName = 'FirstUseDate';"))
             Assert.Equal("1|0|1", run.Sql("SELECT group_concat(blnValue, '|') FROM (SELECT blnValue FROM Settings WHERE KeyName IN ('GenThumbNails', 'SuppressGraphics', 'ToolTips') ORDER BY KeyName);"))
             Assert.True(Directory.Exists(Path.Combine(run.Folder, "Data", "Pictures")))
@@ -32,17 +29,11 @@ Public Class StartTests
     Public Sub ExitScramblesTheDataFileAndTheNextStartRestoresIt()
         Using run As New ProgramRun()
             run.Sql("INSERT INTO invItem (Description, invTypesID, invLocsID, invRoomsID, invMfgID, invPosID) VALUES ('Lamp', 100000, 100000, 100000, 100000, 100000);")
-            run.Start()
-            Assert.True(run.WaitWindow("EVALUATION"))
-            Assert.True(run.PressOK())
-            Assert.True(run.WaitWindow("^Information$"))
+            Assert.True(run.StartToMainWindow())
             Assert.True(run.Quit())
             Assert.NotEqual("SQLite format 3", Text.Encoding.ASCII.GetString(File.ReadAllBytes(run.DataFile), 0, 15))
 
-            run.Start()
-            Assert.True(run.WaitWindow("EVALUATION"))
-            Assert.True(run.PressOK())
-            Assert.True(run.WaitWindow("^Information$"))
+            Assert.True(run.StartToMainWindow())
             Assert.Equal("Lamp", run.Sql("SELECT Description FROM invItem;"))
             Assert.True(run.Quit())
         End Using
@@ -51,10 +42,7 @@ Public Class StartTests
     <Fact>
     Public Sub SecondStartSaysItIsAlreadyRunningAndEndsWhileTheFirstGoesOn()
         Using run As New ProgramRun()
-            run.Start()
-            Assert.True(run.WaitWindow("EVALUATION"))
-            Assert.True(run.PressOK())
-            Assert.True(run.WaitWindow("^Information$"))
+            Assert.True(run.StartToMainWindow())
             Dim first As Object = run.Program
             run.Start()
             ' The box "HomeStuff is already running..." (its title: HomeStuff), before any splash.
