@@ -79,8 +79,7 @@ namespace C1InstallerClass
                 if (result == DialogResult.Yes)
                 {
                     // Delete all images and receipts, leaving the Data directory
-                    String[] DirEntries = new string[0];
-                    DirEntries = Directory.GetDirectories(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) +
+                    String[] DirEntries = Directory.GetDirectories(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) +
                         "\\Braneria\\HomeStuff");
 
                     foreach (String DirEntry in DirEntries)
@@ -101,10 +100,9 @@ namespace C1InstallerClass
                         }
                     }
 
-                    String[] FileEntries = new string[0];
                     // Only files directly in the shared folder are listed here; files inside the
                     // kept Data subfolder are left alone.
-                    FileEntries = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) +
+                    String[] FileEntries = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) +
                         "\\Braneria\\HomeStuff");
 
                     foreach (String FileEntry in FileEntries)
