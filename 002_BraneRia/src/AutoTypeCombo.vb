@@ -51,7 +51,6 @@ Public Class AutoTypeCombo
                                        System.Windows.Forms.KeyPressEventArgs) _
                                        Handles MyBase.KeyPress
 
-        Dim sKeyBuffer As String
 
         Dim iPosStart As Integer
         Dim iIndex As Integer
@@ -84,10 +83,9 @@ Public Class AutoTypeCombo
                     iPosStart = SelectionStart + 1
                 End If
 
-                sKeyBuffer = mKeyBuffer
                 ' FindString is a case-insensitive prefix search that returns the first matching
                 ' index, or -1.
-                iIndex = FindString(sKeyBuffer)
+                iIndex = FindString(mKeyBuffer)
                 If iIndex <> -1 Then
                     If DroppedDown = False Then DroppedDown = True
                     ' Selecting the match fills Text with its whole Display, and the selection

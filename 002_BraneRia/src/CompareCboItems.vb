@@ -11,20 +11,20 @@ Imports System.Collections
 Friend Class CompareCboItems
     Implements IComparer
 
-    Function Compare(ByVal Display1 As Object, _
-                     ByVal Display2 As Object) As Integer _
+    Function Compare(ByVal Item1 As Object, _
+                     ByVal Item2 As Object) As Integer _
                     Implements IComparer.Compare
 
         Const Ascending As Integer = 1
         Const Descending As Integer = -1
         ' If either argument is NULL then do something….
-        If Display1 Is Nothing And Display2 Is Nothing Then
+        If Item1 Is Nothing And Item2 Is Nothing Then
             Compare = 0
             Exit Function
-        ElseIf Display1 Is Nothing Then
+        ElseIf Item1 Is Nothing Then
             Compare = Ascending
             Exit Function
-        ElseIf Display2 Is Nothing Then
+        ElseIf Item2 Is Nothing Then
             Compare = Descending
             Exit Function
         End If
@@ -32,13 +32,13 @@ Friend Class CompareCboItems
         ' Compare the two items 'Use Advanced Custom Comparison (you may
         'like to use overload if you are using .NET 2005).
 
-        Dim objDisplay1 As swCboItem = CType(Display1, swCboItem)
+        Dim objItem1 As swCboItem = CType(Item1, swCboItem)
         ' Any object that is not a swCboItem makes CType throw InvalidCastException, so a list
         ' given to Sort must hold only swCboItem objects.
-        Dim objDisplay2 As swCboItem = CType(Display2, swCboItem)
+        Dim objItem2 As swCboItem = CType(Item2, swCboItem)
         ' CompareMethod.Text ignores case, so "apple" and "Apple" compare as 0 and their order
         ' after sorting is not fixed.
-        Compare = StrComp(objDisplay1.Display, objDisplay2.Display, _
+        Compare = StrComp(objItem1.Display, objItem2.Display, _
                                    CompareMethod.Text)
 
     End Function

@@ -45,12 +45,11 @@ Public Class mnyTextBox
         'String of allowed characters
         Dim AllowedChars As String = "0123456789."
 
-        Dim CharIndex As Integer = AllowedChars.IndexOf( e.KeyChar )
         ' The key replaces the selected text, so a selected period does not count.
         Dim KeptText As String = Me.Text.Remove(Me.SelectionStart, Me.SelectionLength)
 
         ' If the character is pressed other than the allowed chars or more than one period, backspace is OK
-        If (AllowedChars.IndexOf( e.KeyChar ) < 0 Or (e.KeyChar = "." And Me.MoreThanOnePeriod( KeptText ) = True)) AndAlso e.KeyChar <> Chr(8) Then
+        If (AllowedChars.IndexOf( e.KeyChar ) < 0 Or (e.KeyChar = "." And Me.HasPeriod( KeptText ) = True)) AndAlso e.KeyChar <> Chr(8) Then
             e.Handled = True
         End If
 
@@ -63,7 +62,7 @@ Public Class mnyTextBox
     ''' <summary>
     ''' Returns True once there is at least one period, so with "12.5" a second period is refused.
     ''' </summary>
-    Private Function MoreThanOnePeriod(ByVal sValue As String) As Boolean
+    Private Function HasPeriod(ByVal sValue As String) As Boolean
         Dim nCharCount As Integer
 
         For Each i As Char In sValue

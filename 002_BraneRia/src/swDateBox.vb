@@ -31,12 +31,11 @@ Public Class swDateBox
         'String of allowed characters
         Dim AllowedChars As String = "0123456789/"
 
-        Dim CharIndex As Integer = AllowedChars.IndexOf( e.KeyChar )
         ' The key replaces the selected text, so only the text outside the selection is counted.
         Dim KeptText As String = Me.Text.Remove(Me.SelectionStart, Me.SelectionLength)
 
         ' If the character is pressed other than the allowed chars or more than two slashes, backspace is OK
-        If (AllowedChars.IndexOf( e.KeyChar ) < 0 Or (e.KeyChar = "/" And Me.MoreThanTwoSlashes( KeptText ))  Or _
+        If (AllowedChars.IndexOf( e.KeyChar ) < 0 Or (e.KeyChar = "/" And Me.HasTwoSlashes( KeptText ))  Or _
             KeptText.Length >= 10) AndAlso e.KeyChar <> Chr(8) Then
             e.Handled = True
         End If
@@ -50,7 +49,7 @@ Public Class swDateBox
     ''' <summary>
     ''' Returns True from two slashes upward, so "1/2/" refuses a third slash.
     ''' </summary>
-    Private Function MoreThanTwoSlashes(ByVal sValue As String) As Boolean
+    Private Function HasTwoSlashes(ByVal sValue As String) As Boolean
         Dim nCharCount As Integer
 
         For Each i As Char In sValue

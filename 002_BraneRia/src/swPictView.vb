@@ -14,7 +14,7 @@ Public Class swPictView
     ''' Chooses which side drives the scaling in SetAspectRatio and the Fit button.
     ''' </summary>
     Private mLandscape As Boolean
-    Private mMyInitialLocation As Point
+    Private mWorkingAreaLocation As Point
     ''' <summary>
     ''' Pixels added to or taken from the form's height on each Bigger or Smaller click; mZoomW is
     ''' the width counterpart.
@@ -46,7 +46,7 @@ Public Class swPictView
         mZoomH = CInt(Me.Height / 10)
         mZoomW = CInt(Me.Width / 10)
         mInitFormSize = Me.Size
-        mMyInitialLocation = Screen.PrimaryScreen.WorkingArea.Location
+        mWorkingAreaLocation = Screen.PrimaryScreen.WorkingArea.Location
         SetAspectRatio()
         AddHandler Workspace.Resize, Sub() SetAspectRatio()
 
@@ -112,7 +112,7 @@ Public Class swPictView
         NewW = FormW
         NewH = FormH
 
-        Me.Location = mMyInitialLocation
+        Me.Location = mWorkingAreaLocation
         If mLandscape Then 'Landscape
             NewW = System.Windows.Forms.SystemInformation.PrimaryMonitorSize.Width
             ' Height grows by the same factor as width: a 295x269 form on a monitor 1920 pixels

@@ -29,9 +29,9 @@ Public Class swUtilities
         If mImage IsNot Nothing Then
             mImage.Dispose()
         End If
-        ' GetThumbnailImage requires an abort callback, and FalseBoul always returns False, so
+        ' GetThumbnailImage requires an abort callback, and NeverAbort always returns False, so
         ' generation is never cancelled.
-        myCallBack = AddressOf FalseBoul
+        myCallBack = AddressOf NeverAbort
         mImage = New Bitmap(FileName)
         ' This must run after the bitmap loads, because it reads mImage's size to rewrite mWidth
         ' and mHeight.
@@ -44,7 +44,7 @@ Public Class swUtilities
         Return mImage
     End Function
 
-    Private Function FalseBoul() As Boolean
+    Private Function NeverAbort() As Boolean
         Return False
     End Function
 
