@@ -53,7 +53,7 @@ Partial Public Class DSinvItem
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property ProtectedColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property _ProtectedColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.column_Protected
             End Get

@@ -226,7 +226,7 @@ Partial Public Class DSinvItem
         End Property
         
         ''' <summary>
-        ''' Worked case for contactID: after SetcontactIDNull, IscontactIDNull returns True and
+        ''' For example, after SetcontactIDNull, IscontactIDNull returns True and
         ''' reading contactID throws StrongTypingException; after contactID = 7 the getter returns
         ''' 7.
         ''' </summary>
@@ -530,26 +530,26 @@ Partial Public Class DSinvItem
         End Property
         
         ''' <summary>
-        ''' aProtected reads and writes the column named Protected, so the property name and the
+        ''' _Protected reads and writes the column named Protected, so the property name and the
         ''' column name differ.
         ''' </summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Property aProtected() As Boolean
+        Public Property _Protected() As Boolean
             Get
                 Try 
                     ' A DBNull in Protected makes the Boolean cast throw here; a null is never
                     ' read back as False.
-                    Return CType(Me(Me.tableinvTypes.ProtectedColumn),Boolean)
+                    Return CType(Me(Me.tableinvTypes._ProtectedColumn),Boolean)
                 Catch e As Global.System.InvalidCastException
                     ' The message names the column 'Protected', matching the column rather than
-                    ' the property name aProtected.
+                    ' the property name _Protected.
                     Throw New Global.System.Data.StrongTypingException("The value for column 'Protected' in table 'invTypes' is DBNull.", e)
                 End Try
             End Get
             Set
                 ' Stores True or False in Protected; to empty the column, call Set_ProtectedNull
                 ' instead.
-                Me(Me.tableinvTypes.ProtectedColumn) = value
+                Me(Me.tableinvTypes._ProtectedColumn) = value
             End Set
         End Property
         
@@ -583,20 +583,19 @@ Partial Public Class DSinvItem
         End Sub
         
         ''' <summary>
-        ''' Checks the Protected column behind aProtected; the helper carries the column's name, not
-        ''' the property's.
+        ''' Checks the Protected column behind _Protected.
         ''' </summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function Is_ProtectedNull() As Boolean
-            Return Me.IsNull(Me.tableinvTypes.ProtectedColumn)
+            Return Me.IsNull(Me.tableinvTypes._ProtectedColumn)
         End Function
         
         ''' <summary>
-        ''' Writes DBNull to Protected, after which reading aProtected throws StrongTypingException.
+        ''' Writes DBNull to Protected, after which reading _Protected throws StrongTypingException.
         ''' </summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub Set_ProtectedNull()
-            Me(Me.tableinvTypes.ProtectedColumn) = Global.System.Convert.DBNull
+            Me(Me.tableinvTypes._ProtectedColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     
@@ -656,7 +655,7 @@ Partial Public Class DSinvItem
         End Property
         
         ''' <summary>
-        ''' Worked case: a row with intValue = 30 and the other value columns null returns 30 here,
+        ''' For example, a row with intValue = 30 and the other value columns null returns 30 here,
         ''' while reading strValue throws StrongTypingException.
         ''' </summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
