@@ -610,11 +610,10 @@ Public Class frmHsSettings
         Dim RowNum, CatsID As Integer
         If bInitComplete And rdoGeneric.Checked And SelectorsInView() Then
             RowNum = dgSelectors.CurrentRowIndex
-            CatsID = 0
+            CatsID = GENERIC
             Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 2) = CatsID.ToString
-            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), 0)
-            Dim myCell As New System.Windows.Forms.DataGridCell
-            Me.dgSelectors.CurrentCell = myCell
+            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), GENERIC)
+            Me.dgSelectors.CurrentCell = New System.Windows.Forms.DataGridCell
             SetSelectionBar(RowNum)
             btnUpdSelectors.Enabled = DataStoreNeedsUpdate()
         End If
@@ -628,11 +627,10 @@ Public Class frmHsSettings
         Dim RowNum, CatsID As Integer
         If bInitComplete And rdoMusic.Checked And SelectorsInView() Then
             RowNum = Me.dgSelectors.CurrentRowIndex
-            CatsID = 1
+            CatsID = MUSIC
             Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 2) = CatsID.ToString
-            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), 1)
-            Dim myCell As New System.Windows.Forms.DataGridCell
-            Me.dgSelectors.CurrentCell = myCell
+            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), MUSIC)
+            Me.dgSelectors.CurrentCell = New System.Windows.Forms.DataGridCell
             SetSelectionBar(RowNum)
             btnUpdSelectors.Enabled = DataStoreNeedsUpdate()
         End If
@@ -642,11 +640,10 @@ Public Class frmHsSettings
         Dim RowNum, CatsID As Integer
         If bInitComplete And rdoPublication.Checked And SelectorsInView() Then
             RowNum = Me.dgSelectors.CurrentRowIndex
-            CatsID = 2
+            CatsID = BOOKS
             Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 2) = CatsID.ToString
-            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), 2)
-            Dim myCell As New System.Windows.Forms.DataGridCell
-            Me.dgSelectors.CurrentCell = myCell
+            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), BOOKS)
+            Me.dgSelectors.CurrentCell = New System.Windows.Forms.DataGridCell
             SetSelectionBar(RowNum)
             btnUpdSelectors.Enabled = DataStoreNeedsUpdate()
         End If
@@ -656,11 +653,10 @@ Public Class frmHsSettings
         Dim RowNum, CatsID As Integer
         If bInitComplete And rdoVideo.Checked And SelectorsInView() Then
             RowNum = Me.dgSelectors.CurrentRowIndex
-            CatsID = 3
+            CatsID = VIDEO
             Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 2) = CatsID.ToString
-            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), 3)
-            Dim myCell As New System.Windows.Forms.DataGridCell
-            Me.dgSelectors.CurrentCell = myCell
+            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), VIDEO)
+            Me.dgSelectors.CurrentCell = New System.Windows.Forms.DataGridCell
             SetSelectionBar(RowNum)
             btnUpdSelectors.Enabled = DataStoreNeedsUpdate()
         End If
@@ -670,11 +666,10 @@ Public Class frmHsSettings
         Dim RowNum, CatsID As Integer
         If bInitComplete And rdoSoftware.Checked And SelectorsInView() Then
             RowNum = Me.dgSelectors.CurrentRowIndex
-            CatsID = 4
+            CatsID = SOFTWARE
             Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 2) = CatsID.ToString
-            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), 4)
-            Dim myCell As New System.Windows.Forms.DataGridCell
-            Me.dgSelectors.CurrentCell = myCell
+            UpdateCatsIDinItemsTable(CInt(Me.dgSelectors.Item(Me.dgSelectors.CurrentRowIndex, 0).ToString), SOFTWARE)
+            Me.dgSelectors.CurrentCell = New System.Windows.Forms.DataGridCell
             SetSelectionBar(RowNum)
             btnUpdSelectors.Enabled = DataStoreNeedsUpdate()
         End If
@@ -688,32 +683,32 @@ Public Class frmHsSettings
     ''' control. Key-up and character messages are compared the same way.
     ''' </summary>
     Protected Overrides Function ProcessKeyPreview(ByRef m As System.Windows.Forms.Message) As Boolean
-        Dim D As Integer = (m.WParam.ToInt32)
-        DbgMsg(D.ToString)
+        Dim KeyCode As Integer = (m.WParam.ToInt32)
+        DbgMsg(KeyCode.ToString)
         Dim bHandled As Boolean
-        Select Case D
-            Case &HD 'Enter      
+        Select Case KeyCode
+            Case Keys.Enter
                 If dgSelectors.ContainsFocus Then
                     SetSelectionBar()
                     bHandled = ProcessKeyEventArgs(m)
                 End If
-            Case &H21 'page up
+            Case Keys.PageUp
                 If dgSelectors.ContainsFocus And dgSelectors.CurrentCell.RowNumber <= 0 Then
                     SetSelectionBar(0)
                     bHandled = ProcessKeyEventArgs(m)
                 End If
-            Case &H22 ' page down 
+            Case Keys.PageDown
                 If dgSelectors.ContainsFocus And dgSelectors.CurrentCell.RowNumber = DSSelectors.Tables(dgStyle.MappingName).Rows.Count - 1 Then
                     bHandled = ProcessKeyEventArgs(m)
                     SetSelectionBar()
                 End If
-            Case &H26 'scroll up 
+            Case Keys.Up
                 If dgSelectors.ContainsFocus And dgSelectors.CurrentCell.RowNumber <= 0 Then
                     bHandled = ProcessKeyEventArgs(m)
                     SetSelectionBar()
                     Application.DoEvents()
                 End If
-            Case &H28 'scroll down 
+            Case Keys.Down
                 If dgSelectors.ContainsFocus And dgSelectors.CurrentCell.RowNumber = DSSelectors.Tables(dgStyle.MappingName).Rows.Count - 1 Then
                     bHandled = ProcessKeyEventArgs(m)
                     SetSelectionBar()
@@ -781,7 +776,7 @@ Public Class frmHsSettings
         Dim dr As DataRow
         Dim i As Integer
         dt = DSSelectors.Tables(TableName)
-        Dim CutOff As Integer
+        Dim RowsAffected As Integer
         ' Nothing happens for an empty table. DataStoreNeedsUpdate looks at the on-screen table,
         ' which is this same table because both follow the checked radio.
         If DSSelectors.Tables(TableName).Rows.Count > 0 And DataStoreNeedsUpdate() Then
@@ -790,12 +785,12 @@ Public Class frmHsSettings
             Or DataViewRowState.Deleted Or DataViewRowState.ModifiedCurrent
 
             CheckConnectionState(TableName)
-            Dim arra As DataRow()
+            Dim ChangedRows As DataRow()
             ' Select returns an array snapshot, so rows can change state inside the loop without
             ' disturbing the iteration.
-            arra = dt.Select("", "", stateflags)
-            For i = 0 To arra.Length - 1
-                dr = arra(i)
+            ChangedRows = dt.Select("", "", stateflags)
+            For i = 0 To ChangedRows.Length - 1
+                dr = ChangedRows(i)
                 Select Case dr.RowState
                     Case DataRowState.Modified
                         SetDAParameters(TableName, dr)
@@ -803,11 +798,11 @@ Public Class frmHsSettings
                         If dr(DisplayFieldName).ToString = "" Then
                             dr.RejectChanges()
                         Else
-                            CutOff = ExecuteNonQueryCommand(TableName, "Update")
+                            RowsAffected = ExecuteNonQueryCommand(TableName, "Update")
                         End If
                     Case DataRowState.Added
                         SetDAParameters(TableName, dr)
-                        CutOff = ExecuteNonQueryCommand(TableName, "Insert")
+                        RowsAffected = ExecuteNonQueryCommand(TableName, "Insert")
                     Case DataRowState.Deleted
                         ' The current values of a Deleted row cannot be read, and the key and name
                         ' are needed for the item count and the parameters. The row is deleted
@@ -832,12 +827,12 @@ Public Class frmHsSettings
                                     SetInvItemsToUnassigned(KeyFieldName, dr(KeyFieldName).ToString)
                                     SetDAParameters(TableName, dr)
                                     dr.Delete()
-                                    CutOff = ExecuteNonQueryCommand(TableName, "Delete")
+                                    RowsAffected = ExecuteNonQueryCommand(TableName, "Delete")
                                 End If
                             Else
                                 SetDAParameters(TableName, dr)
                                 dr.Delete()
-                                CutOff = ExecuteNonQueryCommand(TableName, "Delete")
+                                RowsAffected = ExecuteNonQueryCommand(TableName, "Delete")
                             End If
                         End If
 
@@ -846,9 +841,9 @@ Public Class frmHsSettings
                 ' written, so its change is accepted and a deleted row leaves the table. Any other
                 ' count, including the 0 returned after a caught OleDbException, rolls the row
                 ' back: an insert vanishes, an edit reverts and a deletion reappears.
-                If CutOff = 1 Then
+                If RowsAffected = 1 Then
                     dr.AcceptChanges()
-                    CutOff = 0
+                    RowsAffected = 0
                 Else
                     dr.RejectChanges()
                 End If
@@ -890,9 +885,7 @@ Public Class frmHsSettings
 
         FillItemsTable()
 
-        Dim foundrows As DataRow()
-        foundrows = DSSelectors.Tables("invITEM1").Select(FieldName & "=" & IDKeyValue)
-        Return foundrows.Length
+        Return DSSelectors.Tables("invITEM1").Select(FieldName & "=" & IDKeyValue).Length
     End Function
 
     ''' <summary>
@@ -903,7 +896,7 @@ Public Class frmHsSettings
         Dim dr As DataRow
         For Each dr In DSSelectors.Tables("invITEM1").Rows
             If dr(fieldName).ToString = IDKeyValue Then
-                dr(fieldName) = 100000
+                dr(fieldName) = UNASSIGNED
             End If
         Next
     End Sub
@@ -1042,18 +1035,18 @@ Public Class frmHsSettings
     ''' unknown table or action name also returns 0, which SubmitUpdates treats as a failure.
     ''' </summary>
     Private Function ExecuteNonQueryCommand(ByVal TableName As String, ByVal ActionName As String) As Integer
-        Dim TableEffected As Integer
+        Dim RowsAffected As Integer
         Select Case TableName
             Case "invTYPES1"
 
                 Try
                     Select Case ActionName
                         Case "Update"
-                            TableEffected = DAinvTypes.UpdateCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvTypes.UpdateCommand.ExecuteNonQuery()
                         Case "Insert"
-                            TableEffected = DAinvTypes.InsertCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvTypes.InsertCommand.ExecuteNonQuery()
                         Case "Delete"
-                            TableEffected = DAinvTypes.DeleteCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvTypes.DeleteCommand.ExecuteNonQuery()
                     End Select
                 Catch posterror As OleDbException
                     MsgBox("OLEDB Error: " & posterror.Message & vbCrLf & "Error Code: " & _
@@ -1065,11 +1058,11 @@ Public Class frmHsSettings
                 Try
                     Select Case ActionName
                         Case "Update"
-                            TableEffected = DAinvLocs.UpdateCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvLocs.UpdateCommand.ExecuteNonQuery()
                         Case "Insert"
-                            TableEffected = DAinvLocs.InsertCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvLocs.InsertCommand.ExecuteNonQuery()
                         Case "Delete"
-                            TableEffected = DAinvLocs.DeleteCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvLocs.DeleteCommand.ExecuteNonQuery()
                     End Select
                 Catch posterror As OleDbException
                     MsgBox("OLEDB Error: " & posterror.Message & vbCrLf & "Error Code: " & _
@@ -1081,11 +1074,11 @@ Public Class frmHsSettings
                 Try
                     Select Case ActionName
                         Case "Update"
-                            TableEffected = DAinvRooms.UpdateCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvRooms.UpdateCommand.ExecuteNonQuery()
                         Case "Insert"
-                            TableEffected = DAinvRooms.InsertCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvRooms.InsertCommand.ExecuteNonQuery()
                         Case "Delete"
-                            TableEffected = DAinvRooms.DeleteCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvRooms.DeleteCommand.ExecuteNonQuery()
                     End Select
                 Catch posterror As OleDbException
                     MsgBox("OLEDB Error: " & posterror.Message & vbCrLf & "Error Code: " & _
@@ -1097,11 +1090,11 @@ Public Class frmHsSettings
                 Try
                     Select Case ActionName
                         Case "Update"
-                            TableEffected = DAinvPOS.UpdateCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvPOS.UpdateCommand.ExecuteNonQuery()
                         Case "Insert"
-                            TableEffected = DAinvPOS.InsertCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvPOS.InsertCommand.ExecuteNonQuery()
                         Case "Delete"
-                            TableEffected = DAinvPOS.DeleteCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvPOS.DeleteCommand.ExecuteNonQuery()
                     End Select
                 Catch posterror As OleDbException
                     MsgBox("OLEDB Error: " & posterror.Message & vbCrLf & "Error Code: " & _
@@ -1113,18 +1106,18 @@ Public Class frmHsSettings
                 Try
                     Select Case ActionName
                         Case "Update"
-                            TableEffected = DAinvMfg.UpdateCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvMfg.UpdateCommand.ExecuteNonQuery()
                         Case "Insert"
-                            TableEffected = DAinvMfg.InsertCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvMfg.InsertCommand.ExecuteNonQuery()
                         Case "Delete"
-                            TableEffected = DAinvMfg.DeleteCommand.ExecuteNonQuery()
+                            RowsAffected = DAinvMfg.DeleteCommand.ExecuteNonQuery()
                     End Select
                 Catch posterror As OleDbException
                     MsgBox("OLEDB Error: " & posterror.Message & vbCrLf & "Error Code: " & _
                      posterror.ErrorCode)
                 End Try
         End Select
-        Return TableEffected
+        Return RowsAffected
     End Function
 
     ''' <summary>
@@ -1191,19 +1184,19 @@ Public Class frmHsSettings
         Dim strKeyColumnName As String
         Dim strTableName As String
 
-        Dim dtTablFromData As New DataTable
+        Dim dtItems As DataTable
         strKeyColumnName = dgKeyColumn.MappingName
         strTableName = dgStyle.MappingName
 
 
         FillItemsTable()
 
-        dtTablFromData = DSSelectors.Tables("invITEM1")
-        i = dtTablFromData.Rows.Count
+        dtItems = DSSelectors.Tables("invITEM1")
+        i = dtItems.Rows.Count
         If i > 0 Then
             For Each dr In DSSelectors.Tables(strTableName).Rows
                 If dr.RowState = DataRowState.Unchanged Then
-                    foundrows = dtTablFromData.Select(strKeyColumnName & " = " & dr(0).ToString)
+                    foundrows = dtItems.Select(strKeyColumnName & " = " & dr(0).ToString)
                     If foundrows.Length = 0 Then
                         ' Deleting an unchanged row only changes its state and leaves it in Rows,
                         ' so the For Each over the same collection carries on.
@@ -1212,7 +1205,7 @@ Public Class frmHsSettings
                     End If
                 End If
             Next
-            dtTablFromData.Dispose()
+            dtItems.Dispose()
         End If
         If counter > 0 Then
             Return True
@@ -1249,12 +1242,12 @@ Public Class frmHsSettings
     ''' Sets Enabled on the direct children of the Selection Editor group box. Controls inside the
     ''' two radio group boxes follow their box. True also lays out and repaints the grid.
     ''' </summary>
-    Private Sub EnableDataEntry(ByVal bBoolean As Boolean)
+    Private Sub EnableDataEntry(ByVal EnabledParameter As Boolean)
         Dim ctl As Control
         For Each ctl In GroupBox1.Controls
-            ctl.Enabled = bBoolean
+            ctl.Enabled = EnabledParameter
         Next
-        If bBoolean = True Then
+        If EnabledParameter = True Then
             dgSelectors.PerformLayout()
             dgSelectors.Refresh()
         End If
@@ -1316,15 +1309,15 @@ Public Class frmHsSettings
     Private Sub SetCategoryRadios(ByVal CatsID As Integer)
         bInitComplete = False
         Select Case CatsID
-            Case 0
+            Case GENERIC
                 Me.rdoGeneric.Checked = True
-            Case 1
+            Case MUSIC
                 Me.rdoMusic.Checked = True
-            Case 2
+            Case BOOKS
                 Me.rdoPublication.Checked = True
-            Case 3
+            Case VIDEO
                 Me.rdoVideo.Checked = True
-            Case 4
+            Case SOFTWARE
                 Me.rdoSoftware.Checked = True
         End Select
         bInitComplete = True
