@@ -65,8 +65,8 @@ Inherits System.Windows.Forms.Form
         Me.MenuItem4 = New System.Windows.Forms.MenuItem()
         Me.StatusBar1 = New System.Windows.Forms.StatusBar()
         Me.pnlStatus = New System.Windows.Forms.StatusBarPanel()
-        Me.pnlAllStats = New System.Windows.Forms.StatusBarPanel()
         Me.pnlViewStats = New System.Windows.Forms.StatusBarPanel()
+        Me.pnlAllStats = New System.Windows.Forms.StatusBarPanel()
         Me.HelpProvider = New System.Windows.Forms.HelpProvider()
         Me.pnlToolBar = New System.Windows.Forms.Panel()
         Me.cboFilterRooms = New BraneRia.AutoTypeCombo()
@@ -155,8 +155,8 @@ Inherits System.Windows.Forms.Form
         Me.prtDialog = New System.Windows.Forms.PrintDialog()
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
         CType(Me.pnlStatus, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.pnlAllStats, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pnlViewStats, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pnlAllStats, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlToolBar.SuspendLayout()
         Me.pnlTabStrip.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -412,7 +412,7 @@ Inherits System.Windows.Forms.Form
         Me.StatusBar1.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.StatusBar1.Location = New System.Drawing.Point(0, 553)
         Me.StatusBar1.Name = "StatusBar1"
-        Me.StatusBar1.Panels.AddRange(New System.Windows.Forms.StatusBarPanel() {Me.pnlStatus, Me.pnlAllStats, Me.pnlViewStats})
+        Me.StatusBar1.Panels.AddRange(New System.Windows.Forms.StatusBarPanel() {Me.pnlStatus, Me.pnlViewStats, Me.pnlAllStats})
         Me.HelpProvider.SetShowHelp(Me.StatusBar1, False)
         Me.StatusBar1.ShowPanels = True
         Me.StatusBar1.Size = New System.Drawing.Size(758, 22)
@@ -424,20 +424,20 @@ Inherits System.Windows.Forms.Form
         Me.pnlStatus.Name = "pnlStatus"
         Me.pnlStatus.Width = 320
         '
-        'pnlAllStats
-        '
-        Me.pnlAllStats.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Me.pnlAllStats.AutoSize = System.Windows.Forms.StatusBarPanelAutoSize.Spring
-        Me.pnlAllStats.Name = "pnlAllStats"
-        Me.pnlAllStats.ToolTipText = "Items/Total Purchase Price/Total Replacement Cost in current view."
-        Me.pnlAllStats.Width = 221
-        '
         'pnlViewStats
         '
         Me.pnlViewStats.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Me.pnlViewStats.AutoSize = System.Windows.Forms.StatusBarPanelAutoSize.Spring
         Me.pnlViewStats.Name = "pnlViewStats"
-        Me.pnlViewStats.ToolTipText = "Items/Total Purchase Price/Total Replacement Cost in database."
-        Me.pnlViewStats.Width = 217
+        Me.pnlViewStats.ToolTipText = "Items/Total Purchase Price/Total Replacement Cost in current view."
+        Me.pnlViewStats.Width = 221
+        '
+        'pnlAllStats
+        '
+        Me.pnlAllStats.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Me.pnlAllStats.Name = "pnlAllStats"
+        Me.pnlAllStats.ToolTipText = "Items/Total Purchase Price/Total Replacement Cost in database."
+        Me.pnlAllStats.Width = 217
         '
         'HelpProvider
         '
@@ -1403,8 +1403,8 @@ Inherits System.Windows.Forms.Form
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "HomeStuff"
         CType(Me.pnlStatus, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.pnlAllStats, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pnlViewStats, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pnlAllStats, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlToolBar.ResumeLayout(False)
         Me.pnlToolBar.PerformLayout()
         Me.pnlTabStrip.ResumeLayout(False)

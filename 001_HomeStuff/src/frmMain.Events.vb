@@ -545,7 +545,7 @@ Partial Public Class frmMain
         Dim MyId As String
         Dim Item As DSinvItem.invRoomsRow
         Dim MyItem As SWcboItem
-        Dim pInt As Integer
+        Dim pIndx As Integer
 
         ' Same flow as new locations: confirm, add and save the room, find it by name, then add it
         ' to both cboRooms and cboFilterRooms.
@@ -560,9 +560,9 @@ Partial Public Class frmMain
                     Me.cboRooms.SelectedIndex = Me.cboRooms.swAddItem(MyItem)
                     ' The room filter's selected index is saved and restored around the add, so
                     ' the current room filter is kept.
-                    pInt = Me.cboFilterRooms.SelectedIndex
+                    pIndx = Me.cboFilterRooms.SelectedIndex
                     Me.cboFilterRooms.swAddItem(MyItem)
-                    Me.cboFilterRooms.SelectedIndex = pInt
+                    Me.cboFilterRooms.SelectedIndex = pIndx
                 End If
             Next
         Else
@@ -589,7 +589,7 @@ Partial Public Class frmMain
             Dim Item As DSinvItem.invTypesRow
             Dim NewRow As DSinvItem.invTypesRow
             Dim MyItem As SWcboItem
-            Dim pInt As Integer
+            Dim pIndx As Integer
 
             ' The row is built with NewinvTypesRow and filled by column name, because it also
             ' needs a category ID and a Protected value. New types are always saved with Protected
@@ -609,9 +609,9 @@ Partial Public Class frmMain
                     Me.cboTypes.SelectedIndex = Me.cboTypes.swAddItem(MyItem)
                     ' The item-type filter's selected index is saved and restored around the add,
                     ' so the current type filter is kept.
-                    pInt = Me.cboFilterItemTypes.SelectedIndex
+                    pIndx = Me.cboFilterItemTypes.SelectedIndex
                     Me.cboFilterItemTypes.swAddItem(MyItem)
-                    Me.cboFilterItemTypes.SelectedIndex = pInt
+                    Me.cboFilterItemTypes.SelectedIndex = pIndx
                 End If
             Next
 
@@ -641,7 +641,7 @@ Partial Public Class frmMain
             Me.DSinvItem.invMfg.AddinvMfgRow(NewItem, 0)
             ' Update returns the number of rows saved. AcceptChanges is called only when that
             ' number is above zero, marking the table's rows as unchanged.
-            RowCount = CInt(DAinvMfg.Update(Me.DSinvItem, "invMfg"))
+            RowCount = DAinvMfg.Update(Me.DSinvItem, "invMfg")
             If RowCount > 0 Then
                 Me.DSinvItem.invMfg.AcceptChanges()
             End If
@@ -763,8 +763,8 @@ Partial Public Class frmMain
             Dim MyNullByteArray() As Byte = Nothing
             Me.DSinvItem.selInvItem.AddselInvItemRow("", "", "", 0, 0, Today, Today, _
                                                     "", "", "0", "", "", "", 0, 0, _
-                                                    100000, 100000, 100000, 100000, _
-                                                    100000, 100000, Today, True, MyNullByteArray, Now)
+                                                    UNASSIGNED, UNASSIGNED, UNASSIGNED, UNASSIGNED, _
+                                                    UNASSIGNED, UNASSIGNED, Today, True, MyNullByteArray, Now)
 
             ' Once the row exists, the optional text columns are set to DBNull instead of keeping
             ' the empty strings passed above.

@@ -62,7 +62,7 @@ Partial Public Class frmMain
         Path.GetExtension(SourceFileName))
         ' Chooses the column by exact string equality of folders: a source in PicturesDir is a
         ' picture, and any other folder counts as a receipt.
-        FilePIC = (SourcePath = Path.GetDirectoryName(CStr(APPSETTINGS("PicturesDir")) & "\") & "\")
+        FilePIC = (SourcePath = Path.GetDirectoryName(APPSETTINGS("PicturesDir") & "\") & "\")
 
         'see if setting a new file destroys a record
         If FilePIC And Not DSinvItem.selInvItem(0).IsPictureURINull _
@@ -171,12 +171,11 @@ Partial Public Class frmMain
             If DSinvItem.selInvItem(0).IsPictureURINull Then
                 ' Index 0: no file recorded for this item.
                 pbItem.Image = ImageList1.Images(0)
-            ElseIf CType(APPSETTINGS.blnKey _
-                                   ("GenThumbNails"), Boolean) Then
+            ElseIf APPSETTINGS.blnKey("GenThumbNails") Then
                 Dim PicFileName As String
                 ' The row stores only the short name; the folder always comes from the PicturesDir
                 ' setting.
-                PicFileName = CStr(APPSETTINGS("PicturesDir")) & "\" & _
+                PicFileName = APPSETTINGS("PicturesDir") & "\" & _
                                                   DSinvItem.selInvItem(0).PictureURI
                 If File.Exists(PicFileName) Then
                     ' The box's current size is the target, so the scaled image is sized to this
@@ -197,11 +196,10 @@ Partial Public Class frmMain
             'otherwise display no receipt
             If DSinvItem.selInvItem(0).IsReceiptURINull Then
                 pbReceipt.Image = ImageList1.Images(0)
-            ElseIf CType(APPSETTINGS.blnKey _
-                          ("GenThumbNails"), Boolean) Then
+            ElseIf APPSETTINGS.blnKey("GenThumbNails") Then
                 Dim ReceiptFileName As String
                 ' Receipts are resolved against ReceiptsDir, the counterpart of PicturesDir above.
-                ReceiptFileName = CStr(APPSETTINGS("ReceiptsDir")) & "\" & _
+                ReceiptFileName = APPSETTINGS("ReceiptsDir") & "\" & _
                              DSinvItem.selInvItem(0).ReceiptURI
                 If File.Exists(ReceiptFileName) Then
                     pbReceipt.Image = GenThumbNail(ReceiptFileName, _
@@ -245,7 +243,7 @@ Partial Public Class frmMain
                FilePIC As Boolean
 
         ShortFileName = Path.GetFileName(FileName)
-        FilePIC = (SourcePath = Path.GetDirectoryName(CStr(APPSETTINGS("PicturesDir")) & "\") & "\")
+        FilePIC = (SourcePath = Path.GetDirectoryName(APPSETTINGS("PicturesDir") & "\") & "\")
         With DSinvItem.selInvItem(0)
 
             If SetNull Then
@@ -261,7 +259,7 @@ Partial Public Class frmMain
             ' EndEdit commits the row edit so the adapter sees it, Update writes selInvItem to the
             ' database, and BeginEdit reopens an edit for further form changes.
             .EndEdit()
-            DAselInvItem.Update(CType(DSinvItem, DataSet), "selInvItem")
+            DAselInvItem.Update(DSinvItem, "selInvItem")
             .BeginEdit()
         End With
     End Sub
@@ -328,7 +326,7 @@ Partial Public Class frmMain
             ' Timer gives the seconds since midnight, with a fractional part.
             dblTime = DateAndTime.Timer
             ' Year minus 2000, month and day are appended without zero padding.
-            TempFilename = CStr(CInt(Year(Now)) - 2000)
+            TempFilename = CStr(Year(Now) - 2000)
             TempFilename &= CStr(Month(Now))
             TempFilename &= CStr(DateAndTime.Day(Now))
             ' CStr uses the culture's decimal separator, so both "." and "," are split on; only
@@ -375,24 +373,24 @@ Partial Public Class frmMain
     'Consider the situation where this procedure exists in an algorithm first and
     'Blacks out the items from insertion on file load
     Private Function ImageFileInUseByOtherInvItem(ByVal FileName As String) As Boolean
-        Dim SingleItemMatch As Boolean = False, SingleReceiptMatch As Boolean = False, _
+        Dim MultiplePictureMatches As Boolean = False, MultipleReceiptMatches As Boolean = False, _
         SingleMatchBOTH As Boolean = False, _
         RecordPictureSingleInstance As Boolean = False, _
         RecordReceiptSingleInstance As Boolean = False
 
         ' Reloads every invItem row on each call, so the check sees what the database currently
         ' holds.
-        DAinvItem.Fill(CType(DSinvItem, DataSet), "invItem")
+        DAinvItem.Fill(DSinvItem, "invItem")
         'checks for the PictureURI participating
         With DSinvItem
             Dim FoundMatches() As DataRow = _
                     .Tables("invItem").Select("PictureURI='" & Replace(FileName, "'", "''") & "'")
             ' The same picture name appears in two or more rows.
-            If FoundMatches.Length > 1 Then SingleItemMatch = True
+            If FoundMatches.Length > 1 Then MultiplePictureMatches = True
             If FoundMatches.Length = 1 Then RecordPictureSingleInstance = True
             'checks for the ReceiptURI participating
             FoundMatches = .Tables("invItem").Select("ReceiptURI='" & Replace(FileName, "'", "''") & "'")
-            If FoundMatches.Length > 1 Then SingleReceiptMatch = True
+            If FoundMatches.Length > 1 Then MultipleReceiptMatches = True
             If FoundMatches.Length = 1 Then RecordReceiptSingleInstance = True
             'checks if are references are singular to them both
             SingleMatchBOTH = RecordPictureSingleInstance And _
@@ -402,7 +400,7 @@ Partial Public Class frmMain
         End With
         ' True for two or more PictureURI rows, two or more ReceiptURI rows, or one row in each
         ' column; a single use in only one column gives False.
-        Return SingleItemMatch Or SingleReceiptMatch Or SingleMatchBOTH
+        Return MultiplePictureMatches Or MultipleReceiptMatches Or SingleMatchBOTH
     End Function
 
     'Used to store all of the items of concern for the Run and Run1 procedures

@@ -18,7 +18,7 @@ Partial Public Class frmMain
 
         Dim OldCnt As Integer
         Dim NewCnt As Integer
-        Dim tmp As Integer
+        Dim rowToSelect As Integer
         Dim RowChanged As DSinvItem.selInvItemRow
 
         If TRACE Then TMsg("Supporting Routines: Item_Update")
@@ -71,9 +71,9 @@ Partial Public Class frmMain
                 'of a field he was filtering on).  Since we can't possibly
                 'know what location we have changed the item to, we must
                 'select the first item in the view
-                tmp = 0
+                rowToSelect = 0
             Else
-                tmp = ActiveRow
+                rowToSelect = ActiveRow
             End If
             ' After an add or in a sorted view, the old ActiveRow index no longer points at the
             ' same item. The row is therefore found again by its invItemID.
@@ -81,7 +81,7 @@ Partial Public Class frmMain
                 'Either added a new item or view sorted arbitrarily,
                 'find active item in new view if it there
                 InvitemID = DSinvItem.selInvItem(0).invItemID
-                tmp = FindActiveRow(InvitemID)
+                rowToSelect = FindActiveRow(InvitemID)
                 ' Add mode is left only after the new row has been located, because blnAddingItem
                 ' is still read in the test above.
                 If blnAddingItem Then
@@ -91,7 +91,7 @@ Partial Public Class frmMain
                 End If
             End If
             EnableFiltering()
-            SetSelectionBar(tmp)
+            SetSelectionBar(rowToSelect)
             ResizeTabStripPanel(False)
             DataGrid1.CurrentCell = New DataGridCell(ActiveRow, 1)
         Else
@@ -119,13 +119,13 @@ Partial Public Class frmMain
                 If Not (DSinvItem.selInvItem(0).IsPictureURINull) Then
                     ' PictureURI and ReceiptURI hold names relative to the directories configured
                     ' in APPSETTINGS; the full path joins them with a backslash.
-                    FileName = CStr(APPSETTINGS("PicturesDir")) & "\" & DSinvItem.selInvItem(0).PictureURI.ToString
+                    FileName = APPSETTINGS("PicturesDir") & "\" & DSinvItem.selInvItem(0).PictureURI
                     ' A file that is missing on disk is skipped, so a lost image never blocks
                     ' deleting the record.
                     If File.Exists(FileName) Then DeleteImageFile(FileName, False)
                 End If
                 If Not (DSinvItem.selInvItem(0).IsReceiptURINull) Then
-                    FileName = CStr(APPSETTINGS("ReceiptsDir")) & "\" & DSinvItem.selInvItem(0).ReceiptURI.ToString
+                    FileName = APPSETTINGS("ReceiptsDir") & "\" & DSinvItem.selInvItem(0).ReceiptURI
                     If File.Exists(FileName) Then DeleteImageFile(FileName, False)
                 End If
                 ' Delete only marks the row as deleted; the database row is removed by the Update
@@ -179,12 +179,11 @@ Partial Public Class frmMain
 
         Dim i As Integer = 0
         Dim toDistribute As Integer = 0
-        Dim totalColWidths As Integer = 0
+        Dim colCount As Integer = 0
         Dim totalWid As Integer = 0
         Dim gc As DataGridColumnStyle
 
-        ' Despite its name, this variable holds the number of column styles, not a width.
-        totalColWidths = Grid.TableStyles(0).GridColumnStyles.Count
+        colCount = Grid.TableStyles(0).GridColumnStyles.Count
 
         If TRACE Then TMsg("Supporting Routines: ResizeDatagridColumns")
 
@@ -192,24 +191,24 @@ Partial Public Class frmMain
         'columns (going from left to right), which are invisible
         'controls.  Determines if there is a difference and if so, 
         'distributes the difference equally on all the visible fields
-        toDistribute = CInt(DataGrid1.Width - intDataGridWidth)
+        toDistribute = DataGrid1.Width - intDataGridWidth
         ' Example: with 9 columns and a grid that grew by 40 pixels, the 4 visible columns each
         ' gain CInt(40 / 4) = 10. CInt rounds to the nearest even number, so a share such as 10.5
         ' becomes 10; the second pass corrects the total.
-        For i = 5 To totalColWidths - 1
+        For i = 5 To colCount - 1
             gc = Grid.TableStyles(0).GridColumnStyles(i)
-            gc.Width = gc.Width + CInt(toDistribute / (totalColWidths - 5))
+            gc.Width = gc.Width + CInt(toDistribute / (colCount - 5))
         Next
 
         'Make sure grid is same width as control; redistribute difference
         'if not
-        For i = 5 To totalColWidths - 1
+        For i = 5 To colCount - 1
             totalWid = totalWid + Grid.TableStyles(0).GridColumnStyles(i).Width
         Next
         gc = Grid.TableStyles(0).GridColumnStyles(5)
         ' Gives column 5 whatever makes the visible widths, plus the fixed 92 and one per visible
         ' column, add up to the grid width exactly.
-        gc.Width = gc.Width + (Grid.Width - (totalWid + 92 + (totalColWidths - 5)))
+        gc.Width = gc.Width + (Grid.Width - (totalWid + 92 + (colCount - 5)))
         Return Grid.Width
 
     End Function
@@ -219,9 +218,9 @@ Partial Public Class frmMain
     ''' and the button and menu captions in step. True always expands and False always collapses;
     ''' tsExpanded is never read to decide.
     ''' </summary>
-    Private Sub ResizeTabStripPanel(ByVal forced As Boolean)
+    Private Sub ResizeTabStripPanel(ByVal ExpandPanel As Boolean)
         If TRACE Then TMsg("Supporting Routines: ResizeTabStripPanel")
-        If forced Then
+        If ExpandPanel Then
             tsExpanded = True
             btnExpand.Text = "Show Less"
             mnuShowMore.Text = "Show Less"
@@ -252,7 +251,7 @@ Partial Public Class frmMain
     Private Sub LoadAutoTypeCombo(ByRef cboObject As AutoTypeCombo, ByVal ListItemName As String, Optional ByVal AllFlag As Boolean = False)
         Dim arList As New ArrayList
         If TRACE Then TMsg("Supporting Routines: LoadAutoTypeCombo")
-        Dim id As DSinvItem.invTypesRow
+        Dim itype As DSinvItem.invTypesRow
         Dim imfg As DSinvItem.invMfgRow
         Dim ipos As DSinvItem.invPOSRow
         Dim ilocs As DSinvItem.invLocsRow
@@ -262,9 +261,9 @@ Partial Public Class frmMain
             Case "ItemTypes"
                 If AllFlag Then arList.Add(New swCboItem("<All Types>", "0"))
                 If DSinvItem.invTypes.Count > 0 Then
-                    For Each id In DSinvItem.invTypes
-                        arList.Add(New swCboItem(id.typeName, Trim(CStr(id.invTypesID))))
-                    Next id
+                    For Each itype In DSinvItem.invTypes
+                        arList.Add(New swCboItem(itype.typeName, Trim(CStr(itype.invTypesID))))
+                    Next itype
                 End If
             Case "Manufacturers"
                 If AllFlag Then arList.Add(New swCboItem("<All Manufacturers>", "0"))
@@ -285,11 +284,11 @@ Partial Public Class frmMain
             ' non-negative numbers, unlike the Trim(CStr(...)) used for the other lists.
             Case "Categories"
                 If AllFlag Then arList.Add(New swCboItem("<All Categories>", "0"))
-                arList.Add(New swCboItem("Generic Item", Str(0)))
-                arList.Add(New swCboItem("Music", Str(1)))
-                arList.Add(New swCboItem("Movies", Str(3)))
-                arList.Add(New swCboItem("Publications", Str(2)))
-                arList.Add(New swCboItem("Software", Str(4)))
+                arList.Add(New swCboItem("Generic Item", Str(GENERIC)))
+                arList.Add(New swCboItem("Music", Str(MUSIC)))
+                arList.Add(New swCboItem("Movies", Str(VIDEO)))
+                arList.Add(New swCboItem("Publications", Str(BOOKS)))
+                arList.Add(New swCboItem("Software", Str(SOFTWARE)))
             Case "Locations"
                 If AllFlag Then arList.Add(New swCboItem("<All Locations>", "0"))
                 If DSinvItem.invLocs.Count > 0 Then
@@ -305,7 +304,7 @@ Partial Public Class frmMain
                     Next iroom
                 End If
         End Select
-        arList.Add(New swCboItem("<Unassigned>", CStr(100000)))
+        arList.Add(New swCboItem("<Unassigned>", CStr(UNASSIGNED)))
         cboObject.swInitialize(arList)
 
     End Sub
@@ -354,7 +353,7 @@ Partial Public Class frmMain
             ' selectable.  Tags are settable in form editor
             For Each varobj In tbpg.Controls
                 If Not varobj.Tag Is Nothing Then
-                    If CStr(varobj.Tag.ToString()) = "AUTOENABLED" Then
+                    If varobj.Tag.ToString() = "AUTOENABLED" Then
                         varobj.Enabled = EnabledParameter
                     End If
                 End If
@@ -378,11 +377,11 @@ Partial Public Class frmMain
         If DisableComponents Then
             StatusBar1.Panels(2).Text = "*** Nothing to Display ***"
             ButtonsSetToNoneInGrid()
-            cboMfg.swSelectValue(CStr(100000))
-            cboTypes.swSelectValue(CStr(100000))
-            cboRetailer.swSelectValue(CStr(100000))
-            cboLocs.swSelectValue(CStr(100000))
-            cboRooms.swSelectValue(CStr(100000))
+            cboMfg.swSelectValue(CStr(UNASSIGNED))
+            cboTypes.swSelectValue(CStr(UNASSIGNED))
+            cboRetailer.swSelectValue(CStr(UNASSIGNED))
+            cboLocs.swSelectValue(CStr(UNASSIGNED))
+            cboRooms.swSelectValue(CStr(UNASSIGNED))
             dtpPurchase.Text = ""
             dtpWarranty.Text = ""
 
@@ -435,9 +434,8 @@ Partial Public Class frmMain
 
         If (Rows > 0) Then
             Dim lCmd As OleDbCommand
-            Dim lCnt As OleDbConnection
+            Dim lCnn As OleDbConnection
             Dim lSQL As String
-            Dim lCnctnSTR As String
             Dim lRdr As OleDbDataReader
             Dim lMainViewRow As DSinvItem.MainViewRow
 
@@ -446,10 +444,9 @@ Partial Public Class frmMain
             lSQL = "SELECT SUM(PurchPrice) AS TotalPaid, " & _
                     "SUM(RepValue) AS TotalReplacement, " & _
                     "COUNT(*) AS TotalItems FROM invItem"
-            lCnctnSTR = STROLEDBCN
-            lCnt = New OleDbConnection(lCnctnSTR)
-            lCnt.Open()
-            lCmd = New OleDbCommand(lSQL, lCnt)
+            lCnn = New OleDbConnection(STROLEDBCN)
+            lCnn.Open()
+            lCmd = New OleDbCommand(lSQL, lCnn)
             lRdr = lCmd.ExecuteReader()
             While lRdr.Read()
                 ' SUM gives null when there are no rows or all values are null; in that case panel
@@ -462,7 +459,7 @@ Partial Public Class frmMain
             End While
             'Close DataReader and DB Connection
             lRdr.Close()
-            lCnt.Close()
+            lCnn.Close()
 
             ' Panel 1 totals come from the filtered rows already in MainView. An unfiltered view
             ' holds every item, so its totals would match panel 2 and a label is shown instead.
@@ -509,41 +506,39 @@ Partial Public Class frmMain
         ' same time  set object to other type to 
         ' avoid losing data 
         With cboFilterItemTypes
-            ' DirectCast to ComboBox reaches the base DataSource property, which is detached
-            ' before the list is cleared.
-            DirectCast(cboFilterItemTypes, ComboBox).DataSource = Nothing
+            cboFilterItemTypes.DataSource = Nothing
             cboFilterItemTypes.swClear()
         End With
         With cboFilterLocation
-            DirectCast(cboFilterLocation, ComboBox).DataSource = Nothing
+            cboFilterLocation.DataSource = Nothing
             cboFilterLocation.swClear()
         End With
         With cboFilterRooms
-            DirectCast(cboFilterRooms, ComboBox).DataSource = Nothing
+            cboFilterRooms.DataSource = Nothing
             cboFilterRooms.swClear()
         End With
         With cboFilterCategories
-            DirectCast(cboFilterCategories, ComboBox).DataSource = Nothing
+            cboFilterCategories.DataSource = Nothing
             cboFilterCategories.swClear()
         End With
         With cboLocs
-            DirectCast(cboLocs, ComboBox).DataSource = Nothing
+            cboLocs.DataSource = Nothing
             cboLocs.swClear()
         End With
         With cboRooms
-            DirectCast(cboRooms, ComboBox).DataSource = Nothing
+            cboRooms.DataSource = Nothing
             cboRooms.swClear()
         End With
         With cboRetailer
-            DirectCast(cboRetailer, ComboBox).DataSource = Nothing
+            cboRetailer.DataSource = Nothing
             cboRetailer.swClear()
         End With
         With cboMfg
-            DirectCast(cboMfg, ComboBox).DataSource = Nothing
+            cboMfg.DataSource = Nothing
             cboMfg.swClear()
         End With
         With cboTypes
-            DirectCast(cboTypes, ComboBox).DataSource = Nothing
+            cboTypes.DataSource = Nothing
             cboTypes.swClear()
         End With
 

@@ -157,13 +157,12 @@ Partial Public Class frmMain
     Private Sub mnuRptItemDetail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRptItemDetail.Click
         Dim TwipSize As New Size
         Dim FileName As String
-        Dim repItemReceipt As HsItemDetail
-        Dim ReceiptSize As Size = New Size
+        Dim repItemDetail As HsItemDetail
         Dim SizingBox As Size = New Size
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         Me.Enabled = False
-        repItemReceipt = New HsItemDetail
+        repItemDetail = New HsItemDetail
         ' Assumes selInvItem holds the selected item in row 0; with no rows the indexer throws. A
         ' null PictureURI becomes an empty string through ToString.
         FileName = DSinvItem.Tables("selInvItem").Rows(0)("PictureURI").ToString
@@ -181,14 +180,14 @@ Partial Public Class frmMain
             TwipSize = GetImageSizeInTwips(FileName)
             ' Both SizingBox fields are read from the report object's Height, so the fitting below
             ' works against a square box of that height.
-            With repItemReceipt.ReportDefinition.ReportObjects("SizingBox")
+            With repItemDetail.ReportDefinition.ReportObjects("SizingBox")
                 SizingBox.Height = .Height
                 SizingBox.Width = .Height
             End With
             ' The image size is scaled into the box, keeping its proportions (see
             ' FitGraphicToSizingBox for worked numbers).
             TwipSize = FitGraphicToSizingBox(TwipSize, SizingBox)
-            With repItemReceipt.ReportDefinition.ReportObjects("tempPicture")
+            With repItemDetail.ReportDefinition.ReportObjects("tempPicture")
                 .Height = TwipSize.Height
                 .Width = TwipSize.Width
                 ' Only portrait results are shifted. E.g. a box of 3000 with an image width of
@@ -202,22 +201,22 @@ Partial Public Class frmMain
 
         ' Data source is bound after the picture column and object sizes are set, so the report
         ' sees both.
-        repItemReceipt.SetDataSource(DSinvItem)
+        repItemDetail.SetDataSource(DSinvItem)
         If APPSETTINGS.blnKey("PreviewReport") Then
             Me.Cursor = Cursors.WaitCursor
             Dim frm2 As New HsRptViewer
-            frm2.CRViewer.ReportSource = repItemReceipt
+            frm2.CRViewer.ReportSource = repItemDetail
             Console.WriteLine("Showing Dialog")
             frm2.ShowDialog()
         Else 'PRINT without Preview
             If Me.PrintOK() Then
                 Me.Cursor = Cursors.WaitCursor
                 Application.DoEvents()
-                repItemReceipt.PrintOptions.PrinterName = prtDialog.PrinterSettings.PrinterName
-                repItemReceipt.PrintToPrinter(prtDialog.PrinterSettings.Copies, prtDialog.PrinterSettings.Collate, prtDialog.PrinterSettings.FromPage, prtDialog.PrinterSettings.ToPage)
+                repItemDetail.PrintOptions.PrinterName = prtDialog.PrinterSettings.PrinterName
+                repItemDetail.PrintToPrinter(prtDialog.PrinterSettings.Copies, prtDialog.PrinterSettings.Collate, prtDialog.PrinterSettings.FromPage, prtDialog.PrinterSettings.ToPage)
             End If
         End If
-        repItemReceipt.Dispose()
+        repItemDetail.Dispose()
         ' Drops the tempPicture bytes written above; the item's other edits stay.
         DSinvItem.selInvItem(0).SettempPictureNull()
         Me.Enabled = True
@@ -232,7 +231,6 @@ Partial Public Class frmMain
         Dim TwipSize As New Size
         Dim FileName As String
         Dim repItemReceipt As HsItemReceipt
-        Dim ReceiptSize As Size = New Size
         Dim SizingBox As Size = New Size
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
@@ -370,9 +368,7 @@ Partial Public Class frmMain
         prtDialog.AllowSelection = False
         prtDialog.ShowHelp = False
         prtDialog.ShowNetwork = True
-        Dim mydlgresult As DialogResult
-        mydlgresult = prtDialog.ShowDialog()
-        If mydlgresult = DialogResult.OK Then
+        If prtDialog.ShowDialog() = DialogResult.OK Then
             Return True
         End If
         Return False
@@ -427,8 +423,7 @@ Partial Public Class frmMain
     ''' box in both directions is returned unchanged.
     ''' </summary>
     Private Function FitGraphicToSizingBox(ByVal ImageSize As Size, ByVal SizingBoxSize As Size) As Size
-        ' Despite the name, this is True when the image is wider than it is tall.
-        Dim HeightBigger As Boolean = ImageSize.Width > ImageSize.Height
+        Dim WidthBigger As Boolean = ImageSize.Width > ImageSize.Height
         Dim UseOriginalSize As Boolean
         Dim AspectRatio As Double
         Dim ConstrainedSize As Size = New Size
@@ -441,7 +436,7 @@ Partial Public Class frmMain
         Else
             ' Wide images are fitted to the box width. E.g. 6400x4800 in a 3000 box gives a ratio
             ' of 0.75, so the result is 3000 by 2250.
-            If HeightBigger Then
+            If WidthBigger Then
                 AspectRatio = ImageSize.Height / ImageSize.Width
                 ConstrainedSize.Width = SizingBoxSize.Width
                 ConstrainedSize.Height = CInt(ConstrainedSize.Width * AspectRatio)
@@ -659,13 +654,13 @@ Partial Public Class frmMain
     ''' so the change shows.
     ''' </summary>
     Private Sub cmMnuItemDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmMnuItemDel.Click
-        Dim myFilename As String = APPSETTINGS("PicturesDir") & "\" & DSinvItem.selInvItem.Item(0).PictureURI.ToString
+        Dim myFilename As String = APPSETTINGS("PicturesDir") & "\" & DSinvItem.selInvItem.Item(0).PictureURI
         DeleteImageFile(myFilename, False)
         RefreshMainView()
         ShowThumbnails()
     End Sub
     Private Sub cmReceiptDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmMnuReceiptDel.Click
-        Dim myFilename As String = APPSETTINGS("ReceiptsDir") & "\" & DSinvItem.selInvItem.Item(0).ReceiptURI.ToString
+        Dim myFilename As String = APPSETTINGS("ReceiptsDir") & "\" & DSinvItem.selInvItem.Item(0).ReceiptURI
         DeleteImageFile(myFilename, False)
         RefreshMainView()
         ShowThumbnails()

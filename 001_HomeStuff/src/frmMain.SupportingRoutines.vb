@@ -29,7 +29,7 @@ Partial Public Class frmMain
         DataGrid1.Enabled = True
         ' Restores the first table style to system colours, with alternate rows in the Info
         ' colour; indexing TableStyles(0) requires the grid to have at least one table style.
-        With CType(DataGrid1.TableStyles(0), DataGridTableStyle)
+        With DataGrid1.TableStyles(0)
             .BackColor = SystemColors.Window
             .AlternatingBackColor = SystemColors.Info
             .ForeColor = SystemColors.ControlText
@@ -452,11 +452,10 @@ Partial Public Class frmMain
 
         'Expiration date on or after purchase date.
         Dim IsOK5 As Boolean = True
-        Dim wd As Date = Me.dtpWarranty.Value
         ' Both values are cut to their short date strings and parsed back, which drops the time of
         ' day. A warranty date on the purchase day therefore passes even when its time is earlier,
         ' for example purchase at 10:00 and warranty at 08:00 on the same day.
-        If CDate(wd.ToShortDateString) < CDate(Me.dtpPurchase.Value.ToShortDateString) Then
+        If CDate(Me.dtpWarranty.Value.ToShortDateString) < CDate(Me.dtpPurchase.Value.ToShortDateString) Then
             ErrorProvider.SetError(Me.dtpWarranty, MakeMessage("The Warranty Date should be set to occur on or after the purchase date.", 45))
             Success = False
             IsOK5 = False

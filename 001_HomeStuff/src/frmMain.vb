@@ -20,7 +20,7 @@ Partial Public Class frmMain
     Dim intMainFormInitialWidth As Integer
     Dim intMainFormInitialHeight As Integer
     ''' <summary>
-    ''' Both flags start False, so any check on them before main() sets them treats the form as not
+    ''' Both flags start False, so any check on them before frmMain_Activated sets them treats the form as not
     ''' yet ready.
     ''' </summary>
     Dim blnResizeEnabled As Boolean
@@ -170,8 +170,8 @@ Partial Public Class frmMain
     ''' shows its plain Text.
     ''' </summary>
     Friend WithEvents pnlStatus As System.Windows.Forms.StatusBarPanel
-    Friend WithEvents pnlAllStats As System.Windows.Forms.StatusBarPanel
     Friend WithEvents pnlViewStats As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents pnlAllStats As System.Windows.Forms.StatusBarPanel
     Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents lblCboLocs As System.Windows.Forms.Label
     Friend WithEvents lblCboPurchAt As System.Windows.Forms.Label

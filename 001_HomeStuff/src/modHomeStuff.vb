@@ -108,10 +108,9 @@ Module modHomeStuff
 
     ' Exit the program and take care of any final actions
     Friend Sub ResumeExit()
-        Dim ptCenter As New Point
         Application.DoEvents()
         Splash = New frmSplash
-        Cursor.Position = CenterPoint(ptCenter)
+        Cursor.Position = CenterPoint(New Point)
         Splash.Cursor = Cursors.WaitCursor
         Splash.lblRegistered.Text = "Thank you for choosing HomeStuff!"
         Splash.TopMost = False
@@ -504,7 +503,6 @@ Module modHomeStuff
     ' Makes attempts to resolve file locks.
     Private Sub ResolveFileLocks()
         Dim i As Integer
-        Dim oTmp As Object
         Dim sw As StreamWriter
         Dim oEnum As System.Collections.IEnumerator
 
@@ -527,8 +525,7 @@ Module modHomeStuff
             Try
                 oEnum = FileSweeper.FileList.GetEnumerator()
                 While oEnum.MoveNext() = True
-                    oTmp = oEnum.Current()
-                    sw.WriteLine(oTmp.ToString())
+                    sw.WriteLine(oEnum.Current().ToString())
                 End While
 
             Finally
@@ -652,7 +649,7 @@ Module modHomeStuff
             If TmpText.Length + SplitTmp(idx).Length <= LineLength Then
                 TmpText = TmpText & SplitTmp(idx) & " "
             Else
-                MakeMessage = MakeMessage & TmpText & Chr(13) & Chr(10)
+                MakeMessage = MakeMessage & TmpText & vbCrLf
                 TmpText = ""
                 TmpText = SplitTmp(idx) & " "
             End If
@@ -827,7 +824,6 @@ Module modHomeStuff
     Private Function CreateOleDAselInvItem() As OleDbDataAdapter
         'This command creates an ole db data adapter with the one sql command and one with cmdtype=text
         Dim theTable As DataTableMapping
-        Dim cmd As OleDb.OleDbCommand
 
         CreateOleDAselInvItem = New OleDbDataAdapter("SELECT * from invItem where invItemID = ?", _
                                                STROLEDBCN)
@@ -865,8 +861,7 @@ Module modHomeStuff
         theTable.ColumnMappings.Add("Timestamp", "Timestamp")
 
         ' we fill the collection with the parameters used to get the data
-        cmd = DirectCast(CreateOleDAselInvItem.SelectCommand, System.Data.OleDb.OleDbCommand)
-        cmd.Parameters.Add("@invItemID", OleDbType.Integer)
+        CreateOleDAselInvItem.SelectCommand.Parameters.Add("@invItemID", OleDbType.Integer)
 
         'Begin Use of UPDATE and INSERT commands on viewlist
         'Use the SelectCommand.Connection as the Prototype since we must use the same connection as the SELECT command
