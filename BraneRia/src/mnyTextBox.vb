@@ -25,7 +25,7 @@ Public Class mnyTextBox
             ' Convert.ToDecimal would throw on it.
             If Not IsNumeric(Me.Text) Then Return 0
             Me.sValue = Format(Me.Text, "Standard")
-            Return Convert.ToDecimal(Format(Me.Text, "Standard"))
+            Return Convert.ToDecimal(Me.sValue)
         End Get
 
         Set(ByVal Value As Decimal)

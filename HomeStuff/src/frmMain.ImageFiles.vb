@@ -290,11 +290,7 @@ Partial Public Class frmMain
             ' both sides fit; 1600x1200 into a 120x90 box gives 1600/120=13.33, so a divisor of 14
             ' and a 114x86 thumbnail.
             Dim matchFactor As Integer
-            If origWidth / thumbWidth >= origHeight / thumbHeight Then
-                matchFactor = CInt(Math.Ceiling(origWidth / thumbWidth))
-            Else
-                matchFactor = CInt(Math.Ceiling(origHeight / thumbHeight))
-            End If
+            matchFactor = CInt(Math.Ceiling(Math.Max(origWidth / thumbWidth, origHeight / thumbHeight)))
             thumbWidth = CInt(origWidth / matchFactor)
             thumbHeight = CInt(origHeight / matchFactor)
             Dim FullSize As Bitmap = BMP
